@@ -1,0 +1,57 @@
+Partial Class frmKeySelect
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmdKeypad8 As System.Windows.Forms.Button
+    Friend WithEvents cmdKeypad7 As System.Windows.Forms.Button
+    Friend WithEvents cmdKeypadMinus As System.Windows.Forms.Button
+    Friend WithEvents cmdKeypadPeriod As System.Windows.Forms.Button
+    Friend WithEvents cmdKeypad0 As System.Windows.Forms.Button
+    Friend WithEvents cmdKeypadPlus As System.Windows.Forms.Button
+    Friend WithEvents cmdKeypadEnter As System.Windows.Forms.Button
+    Friend WithEvents cmdDelete As System.Windows.Forms.Button
+    Friend WithEvents cmdEnd As System.Windows.Forms.Button
+    Friend WithEvents cmdPageDown As System.Windows.Forms.Button
+    Friend WithEvents cmdInsert As System.Windows.Forms.Button
+    Friend WithEvents cmdHome As System.Windows.Forms.Button
+    Friend WithEvents cmdPageUp As System.Windows.Forms.Button
+    Friend WithEvents cmdPrintScreen As System.Windows.Forms.Button
+    Friend WithEvents cmdScrollLock As System.Windows.Forms.Button
+    Friend WithEvents cmdPause As System.Windows.Forms.Button
+    Friend WithEvents cmdF12 As System.Windows.Forms.Button
+    Friend WithEvents cmdF11 As System.Windows.Forms.Button
+    Friend WithEvents cmdF10 As System.Windows.Forms.Button
+    Friend WithEvents cmdF9 As System.Windows.Forms.Button
+    Friend WithEvents cmdF8 As System.Windows.Forms.Button
+    Friend WithEvents cmdF7 As System.Windows.Forms.Button
+    Friend WithEvents cmdF6 As System.Windows.Forms.Button
+    Friend WithEvents cmdF5 As System.Windows.Forms.Button
+    Friend WithEvents cmdF4 As System.Windows.Forms.Button
+    Friend WithEvents cmdF3 As System.Windows.Forms.Button
+    Friend WithEvents cmdF2 As System.Windows.Forms.Button
+    Friend WithEvents cmdF1 As System.Windows.Forms.Button
+    Friend WithEvents cmdEscape As System.Windows.Forms.Button
+    Friend WithEvents cmdF13 As System.Windows.Forms.Button
+    Friend WithEvents cmdF14 As System.Windows.Forms.Button
+    Friend WithEvents cmdF15 As System.Windows.Forms.Button
+    Friend WithEvents cmdF16 As System.Windows.Forms.Button
+    Friend WithEvents cmdF17 As System.Windows.Forms.Button
+    Friend WithEvents cmdF18 As System.Windows.Forms.Button
+    Friend WithEvents cmdF19 As System.Windows.Forms.Button
+    Friend WithEvents cmdF20 As System.Windows.Forms.Button
+    Friend WithEvents cmdF21 As System.Windows.Forms.Button
+    Friend WithEvents cmdF22 As System.Windows.Forms.Button
+    Friend WithEvents cmdF23 As System.Windows.Forms.Button
+    Friend WithEvents cmdF24 As System.Windows.Forms.Button
+    Friend WithEvents cmdPlus As System.Windows.Forms.Button
+    Friend WithEvents tt As System.Windows.Forms.ToolTip
+    Friend WithEvents cmdPipe As System.Windows.Forms.Button
+    Friend WithEvents cmdQuestion As System.Windows.Forms.Button
+    Friend WithEvents cmdTilde As System.Windows.Forms.Button
+    Friend WithEvents cmdCommand As System.Windows.Forms.Button
+    Friend WithEvents chkCaps As System.Windows.Forms.CheckBox
+    Friend WithEvents tmrDisplay As System.Windows.Forms.Timer
+    Friend WithEvents panHighlight As System.Windows.Forms.StatusBarPanel
+    Friend WithEvents cmdWindows As System.Windows.Forms.Button
+    Friend WithEvents ctmKeySelect As System.Windows.Forms.ContextMenu
+    Friend WithEvents ctmKeySelectSmall As System.Windows.Forms.MenuItem
+End Class

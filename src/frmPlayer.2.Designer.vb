@@ -1,0 +1,52 @@
+Partial Class frmPlayer
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ctmsb2FontSizeDefault As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmsb2FontBold As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem38 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmsb2HideMe As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem40 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmsb2Help As System.Windows.Forms.MenuItem
+    Friend WithEvents chkShowBottomStatusBar As System.Windows.Forms.CheckBox
+    Friend WithEvents chkShowMiddleStatusBar As System.Windows.Forms.CheckBox
+    Friend WithEvents chkShowTopStatusBar As System.Windows.Forms.CheckBox
+    Friend WithEvents chkShowToolBar As System.Windows.Forms.CheckBox
+    Friend WithEvents ctmtb1HideMe As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem23 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmsb1HideMe As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmsb5HideMe As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmHelpOnly As System.Windows.Forms.ContextMenu
+    Friend WithEvents ctmHelpOnlyHelp As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem5 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem13 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem19 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1Help As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmTempoHelp As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmPitchHelp As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmRateHelp As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmsb5Help As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmsb1Help As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmPlayerHelp As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmPlayerResize As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmPlayerResizeToDefault As System.Windows.Forms.MenuItem
+    Friend WithEvents chkAutoPlaylistAssign As System.Windows.Forms.CheckBox
+    Friend WithEvents gbAutoAssign As System.Windows.Forms.GroupBox
+    Friend WithEvents tabSettings As System.Windows.Forms.TabControl
+    Friend WithEvents chkAutoMixerAssign As System.Windows.Forms.CheckBox
+    Friend WithEvents MenuItem10 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmToolTempo50 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmToolPitch50 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmToolRate50 As System.Windows.Forms.MenuItem
+    Friend WithEvents picNoVU As System.Windows.Forms.PictureBox
+    Friend WithEvents chkShowVUMeter As System.Windows.Forms.CheckBox
+    Friend WithEvents tbbFF As System.Windows.Forms.ToolBarButton
+    Friend WithEvents tbbRewind As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ctmtb1ButtonsPlayFastForward As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1ButtonsPlayRewind As System.Windows.Forms.MenuItem
+    Friend WithEvents chkShowVUOnly As System.Windows.Forms.CheckBox
+    Friend WithEvents ctmPlayerCreateCopy As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1Key As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1KeyTempo As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1KeyPitch As System.Windows.Forms.MenuItem
+End Class

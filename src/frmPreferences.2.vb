@@ -1,0 +1,4 @@
+Partial Public Class frmPreferences
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class frmQuery
+   Inherits System.Windows.Forms.Form
+
+End Class

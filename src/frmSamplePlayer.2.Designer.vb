@@ -1,0 +1,54 @@
+Partial Class frmSamplePlayer
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ctmtb1ButtonsBankSelector As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1ButtonsAdd As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1ButtonsRename As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1ButtonsRemove As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1ButtonsWidth As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1ButtonsHeight As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1ButtonsMode As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1ButtonsStop As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1ButtonsOutput As System.Windows.Forms.MenuItem
+    Friend WithEvents chkCheckSamples As System.Windows.Forms.CheckBox
+    Friend WithEvents tmrSecond As System.Windows.Forms.Timer
+    Friend WithEvents MenuItem6 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem11 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem13 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem18 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem19 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleLocateMissingMedia As System.Windows.Forms.MenuItem
+    Friend WithEvents chkExtendMediaSearch As System.Windows.Forms.CheckBox
+    Friend WithEvents gbErrorChecking As System.Windows.Forms.GroupBox
+    Friend WithEvents Media1 As AudioDjStudio.AudioDjStudio
+    Friend WithEvents ctmHelpOnly As System.Windows.Forms.ContextMenu
+    Friend WithEvents ctmHelpOnlyHelp As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1Help As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem30 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem31 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem33 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem35 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1Key As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1KeyDefaults As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1KeyActiveSampleBank As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1KeyAdd As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1KeyRename As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1KeyRemove As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1KeyWidth As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1KeyHeight As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1KeyPlayMode As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1KeyStopAll As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1KeyOutput As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1EditButtonTextMode As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmtb1SetAllButtonTextModesToDefaults As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSamplePlayerDefaultSize As System.Windows.Forms.MenuItem
+    Friend WithEvents tabSettings As System.Windows.Forms.TabControl
+    Friend WithEvents cmbVolumeMode As System.Windows.Forms.ComboBox
+    Friend WithEvents gbVolume As System.Windows.Forms.GroupBox
+    Friend WithEvents ctmSamplePlayerHelp As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmsb1Help As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem25 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmPlayModeHelp As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem29 As System.Windows.Forms.MenuItem
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmSamplePlayer
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ctmSampleIDsKeyboardAssignmentAutoAssignAll As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleIDsKeyboardAssignmentRemove As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleIDsKeyboardAssignmentRemoveAll As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmColumnSelectorsKeyboardAssignments As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmColumnSelectorsKeyboardAssignmentsChange As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmColumnSelectorsKeyboardAssignmentsAutoAssignAll As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmColumnSelectorsKeyboardAssignmentsRemove As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmColumnSelectorsKeyboardAssignmentsRemoveAll As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem7 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem9 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem14 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem15 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmColumnSelectorsKeyboardAssignmentsAutoAssign As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleIDsKeyboardAssignmentAutoAssign As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSample As System.Windows.Forms.ContextMenu
+    Friend WithEvents ctmSampleManualLoad As System.Windows.Forms.MenuItem
+    Friend WithEvents ofd1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents MenuItem22 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleRename As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem17 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleFontSize As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleFontBold As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleFontSizeIncrease As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleFontSizeDecrease As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleFontSizeDefault As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem27 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem28 As System.Windows.Forms.MenuItem
+    Friend WithEvents sbpMedia As System.Windows.Forms.StatusBarPanel
+    Friend WithEvents ctmsb1FontSize As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmsb1FontSizeIncrease As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmsb1FontSizeDecrease As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmsb1FontSizeDefault As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmsb1FontBold As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleClearSample As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleClearRow As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleClearColumn As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleClearAll As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleClear As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleDefaultName As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleDefaultNameFolderLevels As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleDefaultNameFolderLevels0 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleDefaultNameFolderLevels1 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleDefaultNameFolderLevels2 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleDefaultNameFolderLevels3 As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleDefaultNameFolderLevelsAll As System.Windows.Forms.MenuItem
+    Friend WithEvents ctmSampleDefaultNameFileExtension As System.Windows.Forms.MenuItem
+End Class
