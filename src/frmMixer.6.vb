@@ -10,8 +10,7 @@ Partial Public Class frmMixer
     ' memory of the form controls
 
     ' these get filled with the last values in the controls when changes are carried out
-    Dim FadeOutStartMem, FadeOutTimeMem, FadeInStartMem, FadeInTimeMem, _
-    PPS As Object
+    Dim FadeOutStartMem As Object
 
     ''' <summary>
     ''' Redraws the fade diagram from the five fade controls. It also writes MixerData(WindowID, 6),
