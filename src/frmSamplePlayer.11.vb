@@ -78,11 +78,11 @@ Partial Public Class frmSamplePlayer
         Proc.Show("Preparing to locate missing media")
         'Get the files in the Media Library
         'Get the library of files to create links to
-        For ColID = 0 To SampleFile.GetUpperBound(0)
+        For ColID As Integer = 0 To SampleFile.GetUpperBound(0)
             ' Progress advances once per step of the first array dimension, not once per file.
             Proc.Progress("Preparing to locate missing media", SampleFile.GetUpperBound(0), ColID)
-            For Bn = 0 To SampleFile.GetUpperBound(1)
-                For RowID = 0 To SampleFile.GetUpperBound(2)
+            For Bn As Integer = 0 To SampleFile.GetUpperBound(1)
+                For RowID As Integer = 0 To SampleFile.GetUpperBound(2)
                     If Len(SampleFile(ColID, Bn, RowID)) > 0 Then
                         ' Every non-empty file in every bank adds two "|"-terminated entries,
                         ' built by PathFormat with -1 and with 0 as the third argument. The string
@@ -99,7 +99,7 @@ Partial Public Class frmSamplePlayer
         'Show it with the new text
         Proc.Show("Locating missing media")
         'For every open Sample (blank or not) check if the file exists
-        For Bn = 0 To Sample.GetUpperBound(0)
+        For Bn As Integer = 0 To Sample.GetUpperBound(0)
             'Update progress
             Proc.Progress("Locating missing media", Sample.GetUpperBound(0), Bn)
             'Get x and y co-ord of Sample within Sample Bank
@@ -225,8 +225,8 @@ Partial Public Class frmSamplePlayer
         Dim RowID As Integer = BankRow(ListIndex)
         ' Both loops are inclusive of BankWidthUBound and BankHeightUBound. Only cells whose row
         ' matches RowID are renamed.
-        For Bn = 0 To BankWidthUBound
-            For Bn2 = 0 To BankHeightUBound
+        For Bn As Integer = 0 To BankWidthUBound
+            For Bn2 As Integer = 0 To BankHeightUBound
                 If RowID = Bn2 Then
                     'Update name
                     SampleName(SamplePlayerData(WindowID, 6), Bn, Bn2) = Processor.PathFormat(SampleFile(SamplePlayerData(WindowID, 6), Bn, Bn2), SamplePlayerData(WindowID, 92), SamplePlayerData(WindowID, 90), True, SamplePlayerData(WindowID, 91))
@@ -244,8 +244,8 @@ Partial Public Class frmSamplePlayer
         Dim ColID As Integer = BankCol(ListIndex)
         Dim RowID As Integer = BankRow(ListIndex)
         ' Only cells in column ColID are renamed. Every other cell is visited and left unchanged.
-        For Bn = 0 To BankWidthUBound
-            For Bn2 = 0 To BankHeightUBound
+        For Bn As Integer = 0 To BankWidthUBound
+            For Bn2 As Integer = 0 To BankHeightUBound
                 If ColID = Bn Then
                     'Update name
                     SampleName(SamplePlayerData(WindowID, 6), Bn, Bn2) = Processor.PathFormat(SampleFile(SamplePlayerData(WindowID, 6), Bn, Bn2), SamplePlayerData(WindowID, 92), SamplePlayerData(WindowID, 90), True, SamplePlayerData(WindowID, 91))
@@ -259,8 +259,8 @@ Partial Public Class frmSamplePlayer
     Private Sub ctmSampleSetToDefaultNameAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctmSampleSetToDefaultNameAll.Click
         If User.CheckAccess(68, "rename Sample's in a Sample Player") = False Then Exit Sub
         ' Every cell in the bank is renamed, including cells with an empty file path.
-        For Bn = 0 To BankWidthUBound
-            For Bn2 = 0 To BankHeightUBound
+        For Bn As Integer = 0 To BankWidthUBound
+            For Bn2 As Integer = 0 To BankHeightUBound
                 'Update name
                 SampleName(SamplePlayerData(WindowID, 6), Bn, Bn2) = Processor.PathFormat(SampleFile(SamplePlayerData(WindowID, 6), Bn, Bn2), SamplePlayerData(WindowID, 92), SamplePlayerData(WindowID, 90), True, SamplePlayerData(WindowID, 91))
             Next Bn2
@@ -478,8 +478,8 @@ Partial Public Class frmSamplePlayer
         End If
         ' The loops run over the full stored dimensions of SampleFile, not BankWidthUBound and
         ' BankHeightUBound. Every column's cell in row RowID is cleared.
-        For Bn = 0 To SampleFile.GetUpperBound(1)
-            For Bn2 = 0 To SampleFile.GetUpperBound(2)
+        For Bn As Integer = 0 To SampleFile.GetUpperBound(1)
+            For Bn2 As Integer = 0 To SampleFile.GetUpperBound(2)
                 If RowID = Bn2 Then
                     'Clear
                     SampleFile(SamplePlayerData(WindowID, 6), Bn, Bn2) = ""
@@ -505,8 +505,8 @@ Partial Public Class frmSamplePlayer
             Exit Sub
         End If
         'Clear all Sample's in this column
-        For Cn = 0 To SampleFile.GetUpperBound(1)
-            For Rn = 0 To SampleFile.GetUpperBound(2)
+        For Cn As Integer = 0 To SampleFile.GetUpperBound(1)
+            For Rn As Integer = 0 To SampleFile.GetUpperBound(2)
                 ' Only cells in column ColID are cleared. The loops still visit every cell in the
                 ' stored grid.
                 If ColID = Cn Then
