@@ -16,6 +16,23 @@ Partial Module modModule1
 #Region "User Profiles"
     Partial Public Class User
 
+        ''' <summary>
+        ''' Access rights by name. Each value is the UserData slot that User control sets for the
+        ''' right and CheckAccess reads.
+        ''' </summary>
+        Public Enum Access
+            FileLoadPlaylist = 61
+            FileSavePlaylist = 62
+            PlaylistReorder = 88
+            PlaylistDelete = 89
+            PlaylistClear = 90
+            PlaylistSort = 91
+            PlaylistSelect = 92
+            PlaylistRenameFile = 95
+            PlaylistFileView = 96
+            OpenMediaInfo = 133
+        End Enum
+
         Public Shared Function GetUserList(ByVal GetConfigFilesOnly As Boolean) As ArrayList
 
             Dim UserFileExt As String
@@ -140,6 +157,18 @@ Partial Module modModule1
             End Try
 
         End Function
+
+        ''' <summary>
+        ''' Sets every UserData slot to 0 for a new user, so no right is granted until one is ticked
+        ''' in User control. The caller then fills in the name and password.
+        ''' </summary>
+        Public Shared Sub SetDefaults()
+
+            For Index As Integer = 0 To UserData.GetUpperBound(0)
+                UserData(Index) = 0
+            Next
+
+        End Sub
 
         Public Shared Function CheckAccess(ByVal UserSetting As Integer, ByVal Message As String) As Boolean
 

@@ -636,6 +636,16 @@ Partial Module modModule1
 			
 		End Sub
 		
+		Public Shared Sub SetPlaylistDefaults(ByVal PlaylistNumber As Integer)
+			
+			For i As Integer = 0 To PlaylistDataDef.GetUpperBound(0)
+				PlaylistData(PlaylistNumber, i) = PlaylistDataDef(i)
+			Next i
+			
+			KeyControl.ReReserveKeys()
+			
+		End Sub
+		
 		Public Shared Sub SetMixerDefaults(ByVal MixerNumber As Integer)
 			
 			For i As Integer = 0 To MixerDataDef.GetUpperBound(0)
@@ -663,6 +673,64 @@ Partial Module modModule1
 			Next i
 			
 			KeyControl.ReReserveKeys()
+			
+		End Sub
+		
+		''' <summary>
+		''' Asks every open window to close. Each window's own Closing handler decides, so a window
+		''' the user has no right to close, or a Player that is playing, stays open.
+		''' </summary>
+		Public Shared Sub CloseAll()
+			
+			For Each Windows As Form() In New Form()() {Player, SamplePlayer, Playlist, Query, Mixer, Filter}
+				For Each OpenWindow As Form In Windows
+					If OpenWindow.Visible Then OpenWindow.Close()
+				Next
+			Next
+			
+		End Sub
+		
+		''' <summary>
+		''' Minimises or restores every open window. Each window's Resize handler still checks the
+		''' user's right to resize it.
+		''' </summary>
+		Public Shared Sub WindowStateAll(ByVal State As FormWindowState)
+			
+			For Each Windows As Form() In New Form()() {Player, SamplePlayer, Playlist, Query, Mixer, Filter}
+				For Each OpenWindow As Form In Windows
+					If OpenWindow.Visible Then OpenWindow.WindowState = State
+				Next
+			Next
+			
+		End Sub
+		
+		''' <summary>
+		''' Shows, after a log on, the windows that were open when the configuration was saved. Each
+		''' window records its visibility in the same marker column that Config.Save tests: 28 for
+		''' PlayerData, 5 for PlaylistData and 0 for the others. The edition's limits then apply.
+		''' </summary>
+		Public Shared Sub OpenWindows()
+			
+			For i As Integer = 0 To Player.GetUpperBound(0)
+				If Not PlayerData(i, 28) = 0 Then Player(i).Show()
+			Next i
+			For i As Integer = 0 To SamplePlayer.GetUpperBound(0)
+				If Not SamplePlayerData(i, 0) = 0 Then SamplePlayer(i).Show()
+			Next i
+			For i As Integer = 0 To Playlist.GetUpperBound(0)
+				If Not PlaylistData(i, 5) = 0 Then Playlist(i).Show()
+			Next i
+			For i As Integer = 0 To Query.GetUpperBound(0)
+				If Not QueryData(i, 0) = 0 Then Query(i).Show()
+			Next i
+			For i As Integer = 0 To Mixer.GetUpperBound(0)
+				If Not MixerData(i, 0) = 0 Then Mixer(i).Show()
+			Next i
+			For i As Integer = 0 To Filter.GetUpperBound(0)
+				If Not FilterData(i, 0) = 0 Then Filter(i).Show()
+			Next i
+			
+			Edition.LimitEdition()
 			
 		End Sub
 		

@@ -450,6 +450,95 @@ EnsureZeroIterations:
 
         End Sub
 
+        Public Shared Sub RowForeColour(ByVal lvw As ListView, ByVal RowID As Integer, ByVal Colour As Color)
+            'Colour the text of a whole row
+
+            ' The item's colour covers its subitems while UseItemStyleForSubItems keeps its default
+            ' of True.
+            lvw.Items.Item(RowID).ForeColor = Colour
+
+        End Sub
+
+        ''' <summary>
+        ''' Sorts by the clicked column in the order the caller keeps in SortOrderMem. The sorter is
+        ''' removed again afterwards, so rows added or moved later keep the place they are given.
+        ''' </summary>
+        Public Shared Sub Sort(ByVal lvw As ListView, ByVal SortOrderMem As SortOrder, ByVal e As ColumnClickEventArgs)
+
+            lvw.ListViewItemSorter = New ListViewComparer(e.Column, SortOrderMem)
+            lvw.Sort()
+            lvw.ListViewItemSorter = Nothing
+
+        End Sub
+
+        ''' <summary>
+        ''' Removes every row whose text in ColumnID repeats an earlier row, so the first copy stays.
+        ''' Without CaseSensitive, "A.mp3" and "a.mp3" count as the same.
+        ''' </summary>
+        Public Shared Sub RemoveDuplicates(ByVal lvw As ListView, ByVal ColumnID As Integer, ByVal CaseSensitive As Boolean)
+
+            Dim i, j As Integer
+            i = 0
+            Do While i < lvw.Items.Count
+                ' The later copies of row i are walked backwards, so a removal does not shift the
+                ' rows still to be checked.
+                For j = lvw.Items.Count - 1 To i + 1 Step -1
+                    If String.Compare(lvw.Items.Item(j).SubItems(ColumnID).Text, lvw.Items.Item(i).SubItems(ColumnID).Text, Not CaseSensitive) = 0 Then
+                        lvw.Items.Item(j).Remove()
+                    End If
+                Next
+                i = i + 1
+            Loop
+
+        End Sub
+
+        Public Shared Sub ClearAllDBFields(ByVal lvw As ListView)
+            'Blank the database columns of every row so they can be read again
+
+            Dim i, j As Integer
+            ' The database columns start at index 3, after the fixed columns of AddDatabaseColumns.
+            For i = 0 To lvw.Items.Count - 1
+                For j = 3 To lvw.Columns.Count - 1
+                    lvw.Items.Item(i).SubItems(j).Text = ""
+                Next
+            Next
+
+        End Sub
+
+        ''' <summary>
+        ''' Puts ReplaceText in ColumnID of every row whose text there is FindText, and returns the
+        ''' number of rows changed.
+        ''' </summary>
+        Public Shared Function ReplaceInRow(ByVal lvw As ListView, ByVal FindText As String, ByVal ReplaceText As String, ByVal ColumnID As Integer) As Integer
+
+            Dim i As Integer
+            Dim Replaced As Integer = 0
+            For i = 0 To lvw.Items.Count - 1
+                If lvw.Items.Item(i).SubItems(ColumnID).Text = FindText Then
+                    lvw.Items.Item(i).SubItems(ColumnID).Text = ReplaceText
+                    Replaced = Replaced + 1
+                End If
+            Next
+
+            Return Replaced
+
+        End Function
+
+        ''' <summary>
+        ''' True when any row holds ItemText in ColumnID. Without CaseSensitive the comparison
+        ''' ignores case.
+        ''' </summary>
+        Public Shared Function IsItemAlreadyInList(ByVal lvw As ListView, ByVal ColumnID As Integer, ByVal ItemText As String, ByVal CaseSensitive As Boolean) As Boolean
+
+            Dim i As Integer
+            For i = 0 To lvw.Items.Count - 1
+                If String.Compare(lvw.Items.Item(i).SubItems(ColumnID).Text, ItemText, Not CaseSensitive) = 0 Then Return True
+            Next
+
+            Return False
+
+        End Function
+
         Public Class ListViewComparer
             Implements IComparer
             ''' <summary>

@@ -150,10 +150,32 @@ Partial Module modModule1
     Public ErrorMessage As String, ErrorHelpTopicID As Integer
 
 #Region " support files encryptions keys "
-    ' placeholder: supply the 8 x 24 key bytes
-    Public seKey(,) As Byte = New Byte(7, 23) {}
-    ' placeholder: supply the 8 x 8 vector bytes
-    Public seVec(,) As Byte = New Byte(7, 7) {}
+    ''' <summary>
+    ''' Placeholder bytes, not the original keys, so files written with other keys can't be read.
+    ''' Each row is one keyset for TripleDES (0 the configuration file, 1 the user files). A key
+    ''' row is three different 8-byte parts, so it is not a weak key.
+    ''' </summary>
+    Public seKey(,) As Byte = New Byte(7, 23) { _
+     {&HF1, &HAF, &H33, &HBD, &H5D, &H62, &HFD, &H4B, &H49, &H8E, &HBE, &HE8, &HA6, &HD4, &HB5, &H1F, &H1D, &H55, &HB8, &HF2, &HEF, &HB, &HF8, &H0}, _
+     {&H1B, &H83, &H2C, &H8E, &H63, &HDE, &H48, &H80, &HD7, &H34, &H86, &H30, &H65, &H21, &H62, &HA2, &HB9, &HD7, &HC9, &HE8, &H3C, &H85, &HE0, &H3}, _
+     {&H7D, &H4C, &HCC, &HC9, &HD2, &H41, &H8D, &H9D, &HE8, &HBE, &HA6, &HE3, &HE6, &HDB, &H89, &HAC, &HF4, &HE9, &HCC, &HE, &HF, &HE5, &H28, &H17}, _
+     {&H70, &H80, &H43, &H61, &H5, &H9E, &H2A, &H3B, &HCE, &HB1, &H8F, &H9C, &HE7, &HB2, &H2C, &HA, &HC4, &H8D, &H89, &H17, &HCD, &H4F, &HC8, &HB6}, _
+     {&H2D, &H3, &HB7, &H25, &H91, &HD7, &HC4, &H4C, &HDA, &HF0, &H31, &HB, &H1A, &H28, &H76, &H4F, &H5A, &H19, &HD1, &H75, &H5B, &H5C, &HFC, &H60}, _
+     {&H92, &H17, &H4B, &H69, &HEE, &H8, &HED, &HC8, &HAD, &H46, &H85, &H6E, &H9, &HD, &H69, &H8E, &HEE, &H57, &H7E, &HE2, &HA0, &H80, &HCE, &H5E}, _
+     {&H1B, &HD9, &HF3, &H6D, &HB, &H5E, &H62, &H5C, &H58, &HE, &H74, &H58, &H13, &HE2, &H81, &H59, &H4, &H95, &HE2, &H2C, &HE5, &HC, &HBF, &HA4}, _
+     {&H5F, &HA3, &HFB, &H17, &H8, &H14, &HF, &HB4, &HC2, &HC5, &HD7, &H19, &H6E, &H37, &H7, &HB, &H2, &HD9, &H90, &H50, &HF9, &HB8, &HD2, &H63}}
+    ''' <summary>
+    ''' Placeholder bytes, one 8-byte vector for each keyset row of seKey.
+    ''' </summary>
+    Public seVec(,) As Byte = New Byte(7, 7) { _
+     {&H9D, &H9D, &H28, &HC5, &H58, &HD4, &H1, &H3}, _
+     {&H32, &H32, &HF3, &HC2, &HC2, &H78, &HE9, &HC8}, _
+     {&HE8, &H7A, &HFB, &H6B, &H21, &H1A, &H68, &H7B}, _
+     {&H14, &HD0, &HAE, &HA, &H54, &HFC, &HEA, &H25}, _
+     {&HE5, &HB5, &H9D, &H78, &HDB, &HAC, &HCD, &H36}, _
+     {&HB1, &HB2, &H45, &HC0, &H43, &HB2, &H14, &H49}, _
+     {&H25, &H72, &HB, &H92, &H62, &H41, &H22, &HE5}, _
+     {&H12, &H9, &H10, &H5C, &H33, &HEB, &HA6, &H88}}
 #End Region
 
 #Region " File locations "
@@ -236,6 +258,14 @@ Partial Module modModule1
     Public SoundNone As AudioDjStudio.enumPlayerStatus = 0
 
     Partial Public Class Processor
+
+        ''' <summary>
+        ''' A message class is passed where a help topic ID goes, and ShowHelp opens the general
+        ''' topic hs100 for any ID under 100.
+        ''' </summary>
+        Public Enum eMessageClass
+            sysSystemMessage = 0
+        End Enum
 
     End Class
 
