@@ -431,7 +431,7 @@ Partial Module modModule1
                     Dim strGetData As String = "SELECT * FROM tblMedia"
 
 
-                    da = New OleDb.OleDbDataAdapter(strGetData, con)
+                    da = New OleDbDataAdapter(strGetData, con)
 
                     ' Loads the whole tblMedia table into memory. Every later read and write works
                     ' on this copy until Update sends the changes back.
@@ -477,7 +477,7 @@ Partial Module modModule1
                     ' Constructing the command builder attaches it to da, which then generates the
                     ' insert, update and delete commands that da.Update needs. The variable itself
                     ' is not used again.
-                    Dim cbr As New OleDb.OleDbCommandBuilder(da)
+                    Dim cbr As New OleDbCommandBuilder(da)
                     da.Update(ds, dsName)
                     ' The pending-change count is reset only after a successful save, so a failed
                     ' Update leaves it counting.
@@ -547,7 +547,7 @@ Partial Module modModule1
             If RowID < 0 Then
                 ' create a new row
                 Try
-                    Dim cbr As New OleDb.OleDbCommandBuilder(da)
+                    Dim cbr As New OleDbCommandBuilder(da)
                     ' A new row starts with fixed defaults: counters at 0, Duration and Rating at
                     ' -1, Notes empty, and Modified taken from the file's last write time in UTC.
                     Dim dNewRow As DataRow = ds.Tables(dsName).NewRow
