@@ -182,11 +182,16 @@ Partial Module modModule1
      UserFilesExt As String = ".ldjpuser", UserConfigFilesExt As String = ".ldjpuserc", _
      FilterFilesExt As String = ".ldjpfilter"
 
+    ''' <summary>
+    ''' Environment.SystemDirectory is empty where there is no Windows system folder (Mono on
+    ''' Linux); the user's application data folder stands in for it there.
+    ''' </summary>
+    Public SystemFolder As String = IIf(Len(Environment.SystemDirectory) > 0, Environment.SystemDirectory, Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData))
     Public ConfigFile() As String = {ApplicationDataPath & "application.ldjpconfig", _
-                                     Processor.ValidatePath(Environment.SystemDirectory) & "secmf1.ocx", _
-                                     Processor.ValidatePath(Environment.SystemDirectory) & "maksev32.dll", _
-                                     Processor.ValidatePath(Environment.SystemDirectory) & "win32dxt4.dll", _
-                                     Processor.ValidatePath(Environment.SystemDirectory) & "sklbintmp.bin"}
+                                     Processor.ValidatePath(SystemFolder) & "secmf1.ocx", _
+                                     Processor.ValidatePath(SystemFolder) & "maksev32.dll", _
+                                     Processor.ValidatePath(SystemFolder) & "win32dxt4.dll", _
+                                     Processor.ValidatePath(SystemFolder) & "sklbintmp.bin"}
 
     Public DebugFile As String = ApplicationDataPath & "debug.txt", _
      ActivationKeyFile As String = ApplicationPath & "activationkey.txt", _
@@ -194,7 +199,7 @@ Partial Module modModule1
     Public HelpFile As String = ApplicationPath & "liveDJpro Help.chm"
     Public EULAFile As String = ApplicationPath & "liveDJpro license agreement.rtf"
 
-    Public FolderCheck() As String = {ApplicationDataPath, Environment.SystemDirectory}
+    Public FolderCheck() As String = {ApplicationDataPath, SystemFolder}
 
 #End Region
 
@@ -221,7 +226,11 @@ Partial Module modModule1
 
 #End Region
 
-    Public FrameworkFolder As String = Processor.PathFormat(Environment.SystemDirectory, True, 0, False, False) & "WINDOWS\Microsoft.NET\Framework\v1.1.4322\"
+    ''' <summary>
+    ''' Without a Windows system folder, the framework folder is that of the runtime the program
+    ''' runs on.
+    ''' </summary>
+    Public FrameworkFolder As String = IIf(Len(Environment.SystemDirectory) > 0, Processor.PathFormat(Environment.SystemDirectory, True, 0, False, False) & "WINDOWS\Microsoft.NET\Framework\v1.1.4322\", System.Runtime.InteropServices.RuntimeEnvironment.GetRuntimeDirectory())
     Public FullProductName As String
 
     Public AcceptedFileTypes As String = ".mp3 .wav .ogg .wma .mod"
