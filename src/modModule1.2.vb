@@ -636,7 +636,7 @@ Partial Module modModule1
             A = 0
             If Len(PathName) > 0 Then
                 For A = Len(PathName) To 1 Step -1
-                    If Mid(PathName, A, 1) = "\" Then
+                    If Mid(PathName, A, 1) = "\" Or Mid(PathName, A, 1) = "/" Then
                         Exit For
                     End If
                 Next
@@ -644,7 +644,7 @@ Partial Module modModule1
                 If Len(FileName) < Len(PathName) Then
                     PathName = Microsoft.VisualBasic.Left(PathName, Len(PathName) - Len(FileName))
                 End If
-                ' With no backslash, the loop ends at 0 and the whole text becomes the file name,
+                ' With no backslash or slash, the loop ends at 0 and the whole text becomes the file name,
                 ' so no folder part remains.
                 If FileName = PathName Then PathName = ""
             End If
@@ -652,7 +652,7 @@ Partial Module modModule1
             A = -1
             If Len(PathName) > 0 And NumberOfPathLevels > 0 Then
                 For B = Len(PathName) To 1 Step -1
-                    If (Mid(PathName, B, 1)) = "\" Then
+                    If (Mid(PathName, B, 1)) = "\" Or Mid(PathName, B, 1) = "/" Then
                         A = A + 1
                     End If
                     If A = NumberOfPathLevels Then Exit For
