@@ -60,6 +60,11 @@ Namespace AudioDjStudio
         Public Fader As FaderObject
         Public ReadOnly DisplayVUMeter As New VuMeter
 
+        ' The component has nothing to show on a form while the program runs.
+        Public Sub New()
+            Visible = False
+        End Sub
+
         Public Function InitSoundSystem(ByVal nPlayers As Integer, ByVal a As Integer, ByVal b As Integer, ByVal c As Integer, ByVal d As Integer, Optional ByVal e As Integer = 0) As Integer
             If Not Players Is Nothing Then Return -14
             ReDim Players(nPlayers - 1)
