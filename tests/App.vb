@@ -1,8 +1,8 @@
 Imports System.Threading
 
 ''' <summary>
-''' Starts the program once per test run, the way frmMain.Main does, on a thread of its own, from the
-''' data files the build ships; Ui runs test code on that thread.
+''' Starts the program once per test run, the way frmMain.Main does, on a thread of its own, from a
+''' fresh copy of the data files the program ships; Ui runs test code on that thread.
 ''' </summary>
 Public Module App
 
@@ -16,8 +16,12 @@ Public Module App
     ''' </summary>
     Public Function Start() As frmMain
         If Main IsNot Nothing Then Return Main
-        For Each F In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data"))
-            If Not F.EndsWith("media.mdb") And Not F.EndsWith("application.ldjpconfig") Then File.Delete(F)
+        Dim Data As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data")
+        For Each F In Directory.GetFiles(Data)
+            File.Delete(F)
+        Next
+        For Each F In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "shipped"))
+            File.Copy(F, Path.Combine(Data, Path.GetFileName(F)))
         Next
         Dim T As New Thread(AddressOf frmMain.Main)
         T.SetApartmentState(ApartmentState.STA)
