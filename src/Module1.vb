@@ -423,7 +423,7 @@ Partial Public Class Window
     End Function
 
     ''' <summary>
-    ''' This walk always goes upward and ignores GoInReverse. It wraps only past the upper end.
+    ''' Walks as GetNextOpenPlayer does, backwards when GoInReverse is set, wrapping at either end.
     ''' </summary>
     Public Shared Function GetNextOpenSamplePlayer(ByVal StartID As Integer, ByVal IncludeNoneSelection As Boolean, ByVal ExcludeID As Integer, ByVal GoInReverse As Boolean) As Integer
         ' This function is used to get the next open player after the playerid given
@@ -433,20 +433,20 @@ Partial Public Class Window
         Dim PlayerID As Integer
         Dim AuxIntegerA As Integer
 
-        PlayerID = StartID + 1
+        If GoInReverse Then PlayerID = StartID - 1 Else PlayerID = StartID + 1
 
         AuxIntegerA = 0
         Do
-            If PlayerID > SamplePlayer.GetUpperBound(0) Then
+            If PlayerID > SamplePlayer.GetUpperBound(0) Or PlayerID < 0 Then
                 If IncludeNoneSelection Then
                     Return -1
                 Else
-                    PlayerID = 0
+                    If PlayerID < 0 Then PlayerID = SamplePlayer.GetUpperBound(0) Else PlayerID = 0
                 End If
             End If
             If AuxIntegerA > SamplePlayer.GetUpperBound(0) Then Exit Do
             If CType(SamplePlayer(PlayerID), Control).Visible And Not PlayerID = ExcludeID Then Return PlayerID
-            PlayerID = PlayerID + 1
+            If GoInReverse Then PlayerID = PlayerID - 1 Else PlayerID = PlayerID + 1
             AuxIntegerA = AuxIntegerA + 1
         Loop
 
@@ -461,20 +461,20 @@ Partial Public Class Window
         Dim PlayerID As Integer
         Dim AuxIntegerA As Integer
 
-        PlayerID = StartID + 1
+        If GoInReverse Then PlayerID = StartID - 1 Else PlayerID = StartID + 1
 
         AuxIntegerA = 0
         Do
-            If PlayerID > Playlist.GetUpperBound(0) Then
+            If PlayerID > Playlist.GetUpperBound(0) Or PlayerID < 0 Then
                 If IncludeNoneSelection Then
                     Return -1
                 Else
-                    PlayerID = 0
+                    If PlayerID < 0 Then PlayerID = Playlist.GetUpperBound(0) Else PlayerID = 0
                 End If
             End If
             If AuxIntegerA > Playlist.GetUpperBound(0) Then Exit Do
             If CType(Playlist(PlayerID), Control).Visible And Not PlayerID = ExcludeID Then Return PlayerID
-            PlayerID = PlayerID + 1
+            If GoInReverse Then PlayerID = PlayerID - 1 Else PlayerID = PlayerID + 1
             AuxIntegerA = AuxIntegerA + 1
         Loop
 
@@ -489,20 +489,20 @@ Partial Public Class Window
         Dim PlayerID As Integer
         Dim AuxIntegerA As Integer
 
-        PlayerID = StartID + 1
+        If GoInReverse Then PlayerID = StartID - 1 Else PlayerID = StartID + 1
 
         AuxIntegerA = 0
         Do
-            If PlayerID > Query.GetUpperBound(0) Then
+            If PlayerID > Query.GetUpperBound(0) Or PlayerID < 0 Then
                 If IncludeNoneSelection Then
                     Return -1
                 Else
-                    PlayerID = 0
+                    If PlayerID < 0 Then PlayerID = Query.GetUpperBound(0) Else PlayerID = 0
                 End If
             End If
             If AuxIntegerA > Query.GetUpperBound(0) Then Exit Do
             If CType(Query(PlayerID), Control).Visible And Not PlayerID = ExcludeID Then Return PlayerID
-            PlayerID = PlayerID + 1
+            If GoInReverse Then PlayerID = PlayerID - 1 Else PlayerID = PlayerID + 1
             AuxIntegerA = AuxIntegerA + 1
         Loop
 
@@ -517,20 +517,20 @@ Partial Public Class Window
         Dim PlayerID As Integer
         Dim AuxIntegerA As Integer
 
-        PlayerID = StartID + 1
+        If GoInReverse Then PlayerID = StartID - 1 Else PlayerID = StartID + 1
 
         AuxIntegerA = 0
         Do
-            If PlayerID > Mixer.GetUpperBound(0) Then
+            If PlayerID > Mixer.GetUpperBound(0) Or PlayerID < 0 Then
                 If IncludeNoneSelection Then
                     Return -1
                 Else
-                    PlayerID = 0
+                    If PlayerID < 0 Then PlayerID = Mixer.GetUpperBound(0) Else PlayerID = 0
                 End If
             End If
             If AuxIntegerA > Mixer.GetUpperBound(0) Then Exit Do
             If CType(Mixer(PlayerID), Control).Visible And Not PlayerID = ExcludeID Then Return PlayerID
-            PlayerID = PlayerID + 1
+            If GoInReverse Then PlayerID = PlayerID - 1 Else PlayerID = PlayerID + 1
             AuxIntegerA = AuxIntegerA + 1
         Loop
 

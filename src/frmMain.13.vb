@@ -24,10 +24,13 @@ Partial Public Class frmMain
         For Count = 130 To 149
             If AppKeyCode = Setting(Count) Then
                 ' Maps the hotkey slot to a toolbar button index: slot 0 stays 0, slot 1 becomes
-                ' 2, and slot n from 2 up becomes n+2, so Setting(133) (slot 3) clicks button 5.
+                ' 2, slots 2 to 7 become n+2, so Setting(133) (slot 3) clicks button 5, and the
+                ' link keys in slots 16 and 17 (Setting(146) and 147) click buttons 11 and 12.
                 Count = Count - 130
                 If Count = 1 Then
                     Count = 2
+                ElseIf Count >= 16 Then
+                    Count = Count - 5
                 ElseIf Count >= 2 Then
                     Count = Count + 2
                 End If

@@ -6,8 +6,9 @@ Partial Module modModule1
 	Partial Public Class Window
 		
 		''' <summary>
-		''' Steps forward from StartID + 1 through the Filter array, wrapping to 0, and returns the
-		''' first visible index other than ExcludeID. It returns -1 if the end of the array is
+		''' Steps forward from StartID + 1 (backwards from StartID - 1 when GoInReverse is set)
+		''' through the Filter array, wrapping at either end, and returns the first visible index
+		''' other than ExcludeID. It returns -1 if the end of the array is
 		''' reached while IncludeNoneSelection is True, and -2 if nothing qualifies. StartID must be
 		''' at least -1, or the first lookup indexes below 0.
 		''' </summary>
@@ -19,14 +20,14 @@ Partial Module modModule1
 			
 			'Find next open Filter
 			
-			n = StartID + 1
+			If GoInReverse Then n = StartID - 1 Else n = StartID + 1
 			' m counts the slots checked, and the loop stops after LastFilter + 1 checks, so each
 			' slot is checked once with StartID last. With LastFilter = 3 and StartID = 2, the
 			' order is 3, 0, 1, 2.
 			m = 0
 			LastFilter = Filter.GetUpperBound(0)
 			Do
-				If n > LastFilter Then
+				If n > LastFilter Or n < 0 Then
 					If IncludeNoneSelection Then
 						' -1 and -2 are both negative, so callers that test for a result below 0
 						' treat them alike.
@@ -34,7 +35,7 @@ Partial Module modModule1
 					Else
 						' Wrapping only happens when a "none" result is not allowed. Otherwise the
 						' search never looks below StartID.
-						n = 0
+						If n < 0 Then n = LastFilter Else n = 0
 					End If
 				End If
 				
@@ -46,7 +47,7 @@ Partial Module modModule1
 					Return n
 				End If
 				
-				n = n + 1
+				If GoInReverse Then n = n - 1 Else n = n + 1
 				m = m + 1
 			Loop
 			

@@ -786,7 +786,7 @@ WindowIDTooBig:
                 Filter(i).Hide()
             Next
 
-            If Setting(SettingName.Sampler_CurrentSampleBank) > EditionSampleBanks(EditionCode) Then
+            If EditionSampleBanks(EditionCode) <> -1 And Setting(SettingName.Sampler_CurrentSampleBank) > EditionSampleBanks(EditionCode) Then
                 Setting(SettingName.Sampler_CurrentSampleBank) = EditionSampleBanks(EditionCode)
                 ' Sample players are told only when the bank was clamped.
                 Command.SendToAll("sampleplayer", "BANKREMOVED", "", -1)
