@@ -37,7 +37,7 @@ Public Class KeyboardTests
         Ui(Sub()
                Assert.Equal("", SamplePlayerData(ID, 60))
                SamplePlayerData(ID, 107) = SamplePlayerDataDef(107)
-               CallPrivate(SP, "RemoveBank", SamplePlayerData(ID, 6))
+               CallPrivate(SP, "RemoveBank", CInt(SamplePlayerData(ID, 6)))
                SP.Close()
            End Sub)
     End Sub
