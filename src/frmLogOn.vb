@@ -69,7 +69,7 @@ Partial Public Class frmLogOn
     sbpTotalUsers.Text = CStr(cmbUser.Items.Count - 1) & " " & Processor.Plural("user", cmbUser.Items.Count - 1)
     cmbUser.SelectedIndex = 0
     'Put this last since adminuser is returned anyway even if there are no more users
-    If Setting(10) = "" Or cmbUser.Items.Count < 2 Then cmbUser.Enabled = False
+    cmbUser.Enabled = Not (Setting(10) = "" Or cmbUser.Items.Count < 2)
     Proc.Hide("Loading User list")
   End Sub
 

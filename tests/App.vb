@@ -61,4 +61,44 @@ Public Module App
         Thread.Sleep(CInt(Seconds * 1000))
     End Sub
 
+    ''' <summary>
+    ''' True when the Info message is waiting, showing or archived in the main window's status bar.
+    ''' </summary>
+    Public Function Said(ByVal Message As String) As Boolean
+        Return Ui(Function()
+                      If InfoMessages.Contains(Message) Or CurrentInfoMessage.StartsWith(Message) Then Return True
+                      For Each Item As ListViewItem In InfoArchive.Items
+                          If Item.Text = Message Then Return True
+                      Next
+                      Return False
+                  End Function)
+    End Function
+
+    ''' <summary>
+    ''' Waits for the modal dialog with this caption (MsgBox or InputBox, on any thread), types Text
+    ''' into its text box when given and presses the button labelled Button. Start the command that
+    ''' opens the dialog with Main.BeginInvoke so the test thread is free to answer it.
+    ''' </summary>
+    Public Sub Answer(ByVal Caption As String, ByVal Button As String, Optional ByVal Text As String = Nothing)
+        Dim Until As Date = Now.AddSeconds(10)
+        Do While Now < Until
+            For Each F As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                If F.Visible And F.Text = Caption Then
+                    F.Invoke(Sub()
+                                 For Each C As Control In F.Controls
+                                     If TypeOf C Is TextBox And Text IsNot Nothing Then C.Text = Text
+                                 Next
+                                 For Each C As Control In F.Controls
+                                     If TypeOf C Is Button AndAlso C.Text.Replace("&", "") = Button Then CType(C, Button).PerformClick()
+                                 Next
+                             End Sub)
+                    Thread.Sleep(300)
+                    Return
+                End If
+            Next
+            Thread.Sleep(100)
+        Loop
+        Throw New TimeoutException("No dialog '" & Caption & "' was shown")
+    End Sub
+
 End Module

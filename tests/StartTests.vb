@@ -19,4 +19,17 @@ Public Class StartTests
            End Sub)
     End Sub
 
+    <Fact> Public Sub StartHidesTheLoadingScreenAndGivesTheWelcomeTrialAndUpdateMessages()
+        Start()
+        Ui(Sub()
+               Assert.Equal("liveDJpro loading ...", Main.lblAppLoad.Text)
+               Assert.False(Main.lblAppLoad.Visible Or Main.prgAppLoad.Visible)
+           End Sub)
+        Assert.True(Said("Good morning, welcome to liveDJpro") Or Said("Good afternoon, welcome to liveDJpro") Or Said("Good evening, welcome to liveDJpro"))
+        ' The shipped configuration has counted no load yet, so this start is the first of LoadLimit.
+        Assert.True(Said("In this Trial Edition, each session is limited to 120 minutes and you have " & (LoadLimit - 1) & " loads remaining"))
+        ' This build was released more than 60 days ago.
+        Assert.True(Said("An update is available for liveDJpro. Please press Control+F4 to check for updates now"))
+    End Sub
+
 End Class
