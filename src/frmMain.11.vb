@@ -92,11 +92,10 @@ Partial Public Class frmMain
         End If
 
         ' Convert the version to a usable number
-        Processor.FilterExceptNumeric(Version(2))
+        Version(2) = Processor.FilterExceptNumeric(Version(2))
         ' Only the third dot-separated part, the build number, is compared with AppBuild. The
-        ' first two parts are never looked at. For "4.2.317" the compared value is 317. Val reads
-        ' leading digits and gives 0 when there are none, so an empty or non-numeric third part
-        ' counts as build 0 and reports "up to date".
+        ' first two parts are never looked at. Only its digits are kept, so "4.2.b317" compares
+        ' 317, and a third part without digits counts as build 0 and reports "up to date".
         VersionNumber = CInt(Val(Version(2)))
 
         ' Get the release schedule

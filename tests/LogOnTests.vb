@@ -122,6 +122,7 @@ Public Class LogOnTests
 
     <Fact> Public Sub LockStopsEveryActionUntilUnlockedWithTheUnlockPassword()
         Start()
+        Dim UnlockPassword As Object = Ui(Function() Setting(179))
         Try
             Ui(Sub()
                    Setting(179) = "open up"
@@ -148,7 +149,7 @@ Public Class LogOnTests
         Finally
             Ui(Sub()
                    Locked = False
-                   Setting(179) = Def(179)
+                   Setting(179) = UnlockPassword
                End Sub)
         End Try
     End Sub
