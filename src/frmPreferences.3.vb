@@ -263,7 +263,7 @@ Partial Public Class frmPreferences
         chkDBModified.Checked = (Val(Setting(173)) <> 0)
         chkDBLocate.Checked = (Val(Setting(174)) <> 0)
         chkDBRemoveMissing.Checked = (Val(Setting(175)) <> 0)
-        chkDBExtendSearch.Checked = (Val(Setting(107)) <> 0)
+        chkDBExtendSearch.Checked = (Val(Setting(109)) <> 0)
 
         ' The upkeep sub-options can only be used while maintenance is on. Extended search and
         ' removing missing files also need Locate.

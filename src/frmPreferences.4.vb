@@ -786,9 +786,9 @@ Partial Public Class frmPreferences
     End Sub
 
     Private Sub chkDBExtendSearch_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDBExtendSearch.CheckedChanged
-        ' Setting 107 holds the extended search option. It is converted with Val, while the
-        ' per-output flags use Int.
-        Setting(107) = Val(chkDBExtendSearch.Checked)
+        ' Setting 109 holds the extended search option that MaintainDB reads. It is converted
+        ' with Val, while the per-output flags use Int.
+        Setting(109) = Val(chkDBExtendSearch.Checked)
         SetUp()
     End Sub
 

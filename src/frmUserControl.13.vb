@@ -302,7 +302,7 @@ Partial Public Class frmUserControl
 
         'Check the new username doesn't already exist...
         '=================================================================================================
-        If Processor.FindInCombo(cmbUser, txtNewUser.Text) > 0 Then
+        If Processor.FindInCombo(cmbUser, txtNewUser.Text) >= 0 Then
             Info.QueueMessage("User name '" & txtNewUser.Text & "' already exists", 992)
             SelectAllUserNameText()
             Exit Sub
@@ -401,6 +401,9 @@ Partial Public Class frmUserControl
                 ' that case the list is not reloaded, and the error text is queued by the catch
                 ' below.
                 Kill(UserFiles & cmbUser.SelectedItem & UserFilesExt)
+                ' The deleted user's data is dropped for the current user's, so no later save writes
+                ' the file again.
+                If CurrentUser = AdminUser Then UserData(0) = AdminUser Else User.Load(UserFiles & CurrentUser & UserFilesExt, False)
                 ' The list is only rebuilt after a successful delete, and the rebuild selects the
                 ' administrator.
                 LoadUsers()

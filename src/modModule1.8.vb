@@ -888,7 +888,8 @@ WindowIDTooBig:
 
             Dim UserList As ArrayList = User.GetUserList(False)
 
-            If UserList.Count >= EditionUser(EditionCode) Then
+            ' -1 is no limit, as in GetUserList.
+            If EditionUser(EditionCode) >= 0 And UserList.Count >= EditionUser(EditionCode) Then
                 If ShowMessageIfMaxReached Then
                     Info.QueueMessage("The maximum number of Users for the " & EditionName & " Edition has been reached", 1120)
                 End If

@@ -61,4 +61,48 @@ Public Module App
         Thread.Sleep(CInt(Seconds * 1000))
     End Sub
 
+    ''' <summary>
+    ''' Runs Job on the program's thread and answers, in order, the modal boxes it opens: an input
+    ''' box gets the answer typed and OK pressed, a message box the button with the answer's text.
+    ''' </summary>
+    Public Sub Answer(ByVal Job As Action, ByVal ParamArray Answers() As String)
+        Dim Done As IAsyncResult = Main.BeginInvoke(Job)
+        For Each Reply In Answers
+            Dim Box As Form = Nothing
+            Dim Until As Date = Now.AddSeconds(10)
+            Do While Box Is Nothing And Now < Until
+                Thread.Sleep(100)
+                Box = Ui(Function() Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(F) F.Modal And F.Visible))
+            Loop
+            If Box Is Nothing Then Throw New TimeoutException("No box opened for the answer '" & Reply & "'")
+            Ui(Sub()
+                   Dim Button As String = Reply
+                   For Each Text As TextBox In Box.Controls.OfType(Of TextBox)()
+                       Text.Text = Reply : Button = "OK"
+                   Next
+                   Box.Controls.OfType(Of Button)().First(Function(B) B.Text.Replace("&", "") = Button).PerformClick()
+               End Sub)
+            Do While Ui(Function() Box.Visible)
+                Thread.Sleep(50)
+            Loop
+        Next
+        Main.EndInvoke(Done)
+    End Sub
+
+    ''' <summary>The Info messages shown since Mark (a count of InfoArchive.Items taken before) and those still queued.</summary>
+    Public Function Messages(ByVal Mark As Integer) As List(Of String)
+        Return Ui(Function()
+                      Dim All As New List(Of String)
+                      For i = Mark To InfoArchive.Items.Count - 1
+                          All.Add(InfoArchive.Items(i).Text)
+                      Next
+                      All.AddRange(InfoMessages.Cast(Of String)())
+                      Return All
+                  End Function)
+    End Function
+
+    Public Function Mark() As Integer
+        Return Ui(Function() InfoArchive.Items.Count)
+    End Function
+
 End Module
