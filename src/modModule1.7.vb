@@ -548,7 +548,7 @@ Partial Module modModule1
 				End If
 				
 				'If the Query setting is blank then set it to the default value
-				If (Len(QueryData(QueryNumber, i)) = 0 Or QueryData(QueryNumber, i) = Nothing) And Len(QueryDataDef(i)) > 0 Then
+				If (Len(QueryData(QueryNumber, i)) = 0 Or QueryData(QueryNumber, i) Is Nothing) And Len(QueryDataDef(i)) > 0 Then
 					QueryData(QueryNumber, i) = QueryDataDef(i)
 				End If
 				
@@ -604,7 +604,7 @@ Partial Module modModule1
 				End If
 				
 				'If the Filter setting is blank then set it to the default value
-				If (Len(FilterData(FilterNumber, i)) = 0 Or FilterData(FilterNumber, i) = Nothing) And Len(FilterDataDef(i)) > 0 Then
+				If (Len(FilterData(FilterNumber, i)) = 0 Or FilterData(FilterNumber, i) Is Nothing) And Len(FilterDataDef(i)) > 0 Then
 					FilterData(FilterNumber, i) = FilterDataDef(i)
 				End If
 				

@@ -15,19 +15,18 @@ Partial Module modModule1
             'Fills an empty listview with a series of fixed and custom table headers based on the current spreadsheet columns
 
             lvw.Clear()
-            ' The three fixed columns always take indexes 0 to 2, so custom columns start at index
-            ' 3.
+            ' Four fixed columns take indexes 0 to 3. Duration, at 3, is read from the database like
+            ' the custom columns after it, and the windows show the time in it.
             lvw.Columns.Add("Media", 100, HorizontalAlignment.Left)
             lvw.Columns.Add("File", 100, HorizontalAlignment.Left)
             lvw.Columns.Add("Play", 100, HorizontalAlignment.Left)
+            lvw.Columns.Add("Duration", 100, HorizontalAlignment.Left)
 
             If DatabaseColumns.Count > 0 Then
 
                 Dim i As Integer
 
                 For i = 0 To DatabaseColumns.Count - 1
-                    ' These names are never added from DatabaseColumns; a Duration column appears
-                    ' only when DatabaseColumns is empty.
                     If DatabaseColumns.Item(i) = "Duration" _
                       Or DatabaseColumns.Item(i) = "LastPlayed" _
                       Or DatabaseColumns.Item(i) = "FirstPlayed" _
@@ -42,9 +41,6 @@ Partial Module modModule1
                         lvw.Columns.Add(DatabaseColumns.Item(i), 100, HorizontalAlignment.Left)
                     End If
                 Next
-
-            Else
-                lvw.Columns.Add("Duration", 100, HorizontalAlignment.Left)
 
             End If
 

@@ -56,6 +56,11 @@ Public Module App
         Main.Invoke(Job)
     End Sub
 
+    ''' <summary>Clicks a tool bar button: its bar raises ButtonClick for it, as for a mouse click.</summary>
+    Public Sub ClickButton(ByVal Button As ToolBarButton)
+        GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Button.Parent, {New ToolBarButtonClickEventArgs(Button)})
+    End Sub
+
     ''' <summary>Lets the program's timers run for the given seconds.</summary>
     Public Sub Wait(ByVal Seconds As Double)
         Thread.Sleep(CInt(Seconds * 1000))
