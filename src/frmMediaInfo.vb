@@ -249,6 +249,8 @@ Public Class frmMediaInfo
 
             txtEntryCount.Text = ""
             lvwHistory.Items.Clear()
+            txtNotes.Text = ""
+            UpdateStatusBars()
 
         Else
             ' Yes, there are files

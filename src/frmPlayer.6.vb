@@ -37,11 +37,11 @@ Partial Public Class frmPlayer
 
         'Update visual objects
         PlayerData(WindowID, 8) = tbVolume.Value
-        ' Slider value is scaled down by SliderFactor and then by 100, e.g. value 250 with
-        ' SliderFactor 10 stores 0.25.
-        PlayerData(WindowID, 9) = CDbl(tbTempo.Value.ToString.Trim) / SliderFactor / 100
-        PlayerData(WindowID, 10) = CDbl(tbPitch.Value.ToString.Trim) / SliderFactor / 100
-        PlayerData(WindowID, 11) = CDbl(tbRate.Value.ToString.Trim) / SliderFactor / 100
+        ' Slider value is scaled down by SliderFactor, as SetUp scales it back up, e.g. value
+        ' 250 with SliderFactor 10 stores 25.
+        PlayerData(WindowID, 9) = CDbl(tbTempo.Value.ToString.Trim) / SliderFactor
+        PlayerData(WindowID, 10) = CDbl(tbPitch.Value.ToString.Trim) / SliderFactor
+        PlayerData(WindowID, 11) = CDbl(tbRate.Value.ToString.Trim) / SliderFactor
 
         PlayerData(WindowID, 29) = Int(Me.WindowState)
         ' Remaining time less the value held in column 13, e.g. duration 200, column 13 = 10,

@@ -747,8 +747,9 @@ Partial Public Class frmPlayer
                 Next i
                 If Len(NewMediaFiles) > 0 Then
                     Command.Send("playlist", "ADDTOPLAYLIST|1", NewMediaFiles, DestinationWindow)
-                    ' The source is told the drop finished only when files were actually sent.
-                    Command.Send(SourceApp, "PLAYLISTDRAGDROPCOMPLETE", "", SourceWindow)
+                    ' The source is told the drop finished only when files were actually sent; as
+                    ' in the Playlist, Explorer and the History Reporter are not told.
+                    If SourceApp <> "explorer" And SourceApp <> "historyreporter" Then Command.Send(SourceApp, "PLAYLISTDRAGDROPCOMPLETE", "", SourceWindow)
                 End If
             End If
         End If

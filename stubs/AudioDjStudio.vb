@@ -1,7 +1,8 @@
 ' Stand-in for the AudioDjStudio audio component, a third-party library that can't be had, with
 ' only the members the program calls. It reads each file's real length with TagLibSharp and keeps a
 ' clock per player for play, pause, seek and stop, at the set tempo or rate; the position stops at
-' the end with the Stopped status. The sound card is a plain stand-in: one output device, no sound.
+' the end with the Stopped status, a last buffer's time after reaching it. The sound card is a
+' plain stand-in: one output device, no sound.
 ' Error codes are the ones DebugControl.GetMediaError names.
 Namespace AudioDjStudio
 
@@ -121,9 +122,13 @@ Namespace AudioDjStudio
         End Function
 
         ' While playing, the position is the one at the last start plus the time since, at the set speed.
+        ' At the end it stays on the duration, still playing, while the card plays its last buffer
+        ' (EndBuffer ms), as the Player's repeat needs to see the end before the sound stops.
+        Private Const EndBuffer As Integer = 250
         Private Function Position(ByVal P As Sound) As Double
             If P.Status <> enumPlayerStatus.SOUND_PLAYING Then Return P.PositionAtStart
             Dim Pos As Double = P.PositionAtStart + (Now - P.Started).TotalMilliseconds * P.Speed
+            If Pos >= P.Duration And Pos < P.Duration + EndBuffer * P.Speed Then Return P.Duration
             If Pos >= P.Duration Then
                 P.Status = enumPlayerStatus.SOUND_STOPPED
                 P.PositionAtStart = P.Duration
