@@ -1,4 +1,5 @@
 Public Class ControlTests
+    Inherits PlayerUse
 
     <Fact> Public Sub OnAirAndTalkFromTheControlMenuReachThePlayersAndTheHistory()
         Start()

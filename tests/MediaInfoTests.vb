@@ -1,4 +1,5 @@
 Public Class MediaInfoTests
+    Inherits PlayerUse
 
     <Fact> Public Sub MediaInformationShowsEditsSavesAndKeepsAFilesFieldsAndHistory()
         Start()

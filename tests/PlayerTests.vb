@@ -2,12 +2,12 @@ Imports System.Reflection
 
 ''' <summary>
 ''' What the Player, Media information and Control tests do as a user does: open a Player, make short
-''' audio files, click tool bar buttons and drop files.
+''' audio files, click tool bar buttons and drop files. The tests inherit it, so its names come first.
 ''' </summary>
-Public Module PlayerUse
+Public Class PlayerUse
 
     ''' <summary>A silent 16-bit mono WAV file of the given length in a temp folder.</summary>
-    Public Function Wav(ByVal Name As String, ByVal Seconds As Double) As String
+    Public Shared Function Wav(ByVal Name As String, ByVal Seconds As Double) As String
         Dim Folder As String = Path.Combine(Path.GetTempPath(), "ldjp-player-tests")
         Directory.CreateDirectory(Folder)
         Dim FileName As String = Path.Combine(Folder, Name & ".wav")
@@ -21,8 +21,11 @@ Public Module PlayerUse
         Return FileName
     End Function
 
-    ''' <summary>The first open Player (opened from the Window menu when none is), on its own: no Playlist or Mixer; called on the UI thread.</summary>
-    Public Function OpenPlayer() As frmPlayer
+    ''' <summary>
+    ''' The first open Player (opened from the Window menu when none is), on its own: no Playlist or
+    ''' Mixer; called on the UI thread.
+    ''' </summary>
+    Public Shared Function OpenPlayer() As frmPlayer
         If Window.CountPlayers() = 0 Then Main.mnuWindowNewPlayer.PerformClick()
         For I As Integer = 0 To Player.GetUpperBound(0)
             If Window.IsPlayerOpen(I) Then
@@ -36,7 +39,7 @@ Public Module PlayerUse
     End Function
 
     ''' <summary>A click on a tool bar button: a toggle button changes state first, as with the mouse.</summary>
-    Public Sub Click(ByVal Bar As ToolBar, ByVal Button As ToolBarButton)
+    Public Shared Sub Click(ByVal Bar As ToolBar, ByVal Button As ToolBarButton)
         If Button.Style = ToolBarButtonStyle.ToggleButton Then Button.Pushed = Not Button.Pushed
         Raise(Bar, "OnButtonClick", New ToolBarButtonClickEventArgs(Button))
     End Sub
@@ -45,7 +48,7 @@ Public Module PlayerUse
     ''' Drops on a control what a drag from a Playlist or Query carries (the text "query|0|file|")
     ''' or, from the file manager, files.
     ''' </summary>
-    Public Sub Drop(ByVal Target As Control, ByVal Data As DataObject)
+    Public Shared Sub Drop(ByVal Target As Control, ByVal Data As DataObject)
         Raise(Target, "OnDragDrop", New DragEventArgs(Data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
     End Sub
 
@@ -53,7 +56,7 @@ Public Module PlayerUse
     ''' The first open Playlist (opened from the Window menu when none is), emptied through its
     ''' Remove menu; called on the UI thread.
     ''' </summary>
-    Public Function EmptyPlaylist() As Integer
+    Public Shared Function EmptyPlaylist() As Integer
         If Window.CountPlaylists() = 0 Then Main.mnuWindowNewPlaylist.PerformClick()
         Dim L As frmPlaylist = Playlist(Window.GetNextOpenPlaylist(-1, False, -1, False))
         For Each Item As ListViewItem In L.lvwList.Items
@@ -63,12 +66,12 @@ Public Module PlayerUse
         Return Array.IndexOf(Playlist, L)
     End Function
 
-    Public Sub Raise(ByVal Target As Object, ByVal Method As String, ByVal Args As EventArgs)
+    Public Shared Sub Raise(ByVal Target As Object, ByVal Method As String, ByVal Args As EventArgs)
         Target.GetType().GetMethod(Method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Target, New Object() {Args})
     End Sub
 
     ''' <summary>Loads a file as a drag from a Query does; empties the Player first.</summary>
-    Public Sub LoadByDrop(ByVal P As frmPlayer, ByVal FileName As String)
+    Public Shared Sub LoadByDrop(ByVal P As frmPlayer, ByVal FileName As String)
         Ui(Sub()
                If P.Media1.GetPlayerStatus(0) = AudioDjStudio.enumPlayerStatus.SOUND_PLAYING Then Click(P.tb1, P.tbbPlayPause)
                P.CloseMedia()
@@ -78,16 +81,17 @@ Public Module PlayerUse
     End Sub
 
     ''' <summary>True once a message Like the pattern is queued, shown or archived in the main window.</summary>
-    Public Function InfoShown(ByVal Pattern As String) As Boolean
+    Public Shared Function InfoShown(ByVal Pattern As String) As Boolean
         For Each Message As String In InfoMessages.ToArray().Concat({CurrentInfoMessage}).Concat(InfoArchive.Items.Cast(Of ListViewItem).Select(Function(I) I.Text))
             If Message Like Pattern Then Return True
         Next
         Return False
     End Function
 
-End Module
+End Class
 
 Public Class PlayerTests
+    Inherits PlayerUse
 
     <Fact> Public Sub LoadPlaySeekPauseAndEndRecordThePlay()
         Start()
