@@ -37,7 +37,7 @@ Partial Public Class frmPlayer
     #End Region
 
     Dim SliderFactor As Integer = 100
-    Dim FadeStartTimer As Integer = 0
+    Dim FadeStartTimer As Long = 0
 
     Dim FormLoading As Boolean = True
 

@@ -491,6 +491,7 @@ Partial Public Class frmPlaylist
                 DataBase.PopulateListViewRow(lvwList, index)
                 PopulateDuration(index)
                 Added = Added + 1
+                PositionInList = PositionInList + 1
             End If
         Next EachItem
 

@@ -538,7 +538,7 @@ Partial Public Class frmPlaylist
                 If InStr(FileLine, PreString) > 0 Then
                     FileData = Replace(FileLine, PreString, "")
                     FileNumber = FileNumber + 1
-                ElseIf InStr(FileLine, ":\") > 0 Or InStr(FileLine, "\\") > 0 Then
+                ElseIf InStr(FileLine, ":\") > 0 Or InStr(FileLine, "\\") > 0 Or FileLine.StartsWith("/") Then
                     FileData = FileLine
                 Else
                     FileData = ""
