@@ -91,8 +91,9 @@ Public Class MixerTests
     ''' <summary>Clicks a menu item that asks for a name, and types the answer and presses OK.</summary>
     Private Shared Sub ClickAndAnswer(ByVal Item As MenuItem, ByVal Title As String, ByVal Answer As String)
         Main.BeginInvoke(New Action(Sub() Item.PerformClick()))
-        Dim Box As Form = Nothing
+        Dim Box As Form = Nothing, Until As Date = Now.AddSeconds(20)
         Do While Box Is Nothing
+            Assert.True(Now < Until, Title & " didn't open")
             Wait(0.2)
             Box = Ui(Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) F.Text = Title And F.Visible))
         Loop

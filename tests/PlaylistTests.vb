@@ -24,7 +24,8 @@ Public Class PlaylistTests
 
     ''' <summary>
     ''' Runs a test on Playlist 1 (opened from the Window menu if it isn't open), emptied, with no
-    ''' Player fed by it; its settings and the Players' links are put back afterwards.
+    ''' Player fed by it and the Info messages emptied; its settings and the Players' links are put
+    ''' back afterwards.
     ''' </summary>
     Friend Shared Sub WithPlaylist(ByVal Test As Action(Of frmPlaylist))
         Start()
@@ -44,6 +45,7 @@ Public Class PlaylistTests
                    If PlayerData(I, 34) = 0 Then Linked.Add(I) : PlayerData(I, 34) = -1
                Next
                P.lvwList.Items.Clear()
+               InfoMessages.Clear() : InfoMessagesHelpTopicID.Clear() : CurrentInfoMessage = ""
            End Sub)
         Try
             Test(P)
@@ -92,14 +94,16 @@ Public Class PlaylistTests
     End Function
 
     ''' <summary>
-    ''' Clicks a menu item that opens a file dialog, and answers the dialog as a user does: the name
-    ''' typed in its File name box, then Open or Save.
+    ''' Clicks a menu item that opens a file dialog, and answers Mono's dialog as a user does: the
+    ''' name typed in its File name box, then Open or Save.
     ''' </summary>
     Friend Shared Sub ClickAndAnswer(ByVal Item As MenuItem, ByVal Dialog As FileDialog, ByVal FileName As String)
         Dim Field = Function(Name As String) GetType(FileDialog).GetField(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Dialog)
         Dim Form As Form = GetType(CommonDialog).GetField("form", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Dialog)
         Main.BeginInvoke(New Action(Sub() Item.PerformClick()))
+        Dim Until As Date = Now.AddSeconds(20)
         Do Until Ui(Function() Form.Visible)
+            Assert.True(Now < Until, Dialog.Title & " didn't open")
             Wait(0.2)
         Loop
         Ui(Sub()
@@ -165,12 +169,12 @@ Public Class PlaylistTests
                          Add(B, A)
                          Dim PLS = Path.Combine(Path.GetDirectoryName(A), "set.pls")
                          Save(P, PLS)
+                         Assert.Equal({"[playlist]", "File1=" & B, "File2=" & A, "NumberOfEntries=2", "Version=2"}, File.ReadAllLines(PLS))
                          ' A type it can't write is refused, and the next Save asks for a name again.
                          Save(P, Path.Combine(Path.GetDirectoryName(A), "set.xyz"))
                          Assert.True(Said("The error message was File type not supported"))
                          Assert.Equal("", Ui(Function() PlaylistData(0, PlayListArrayPosition.SavedFilename)))
                          Assert.False(File.Exists(Path.Combine(Path.GetDirectoryName(A), "set.xyz")))
-                         Assert.Equal({"[playlist]", "File1=" & B, "File2=" & A, "NumberOfEntries=2", "Version=2"}, File.ReadAllLines(PLS))
                          Clear(P)
                          ClickAndAnswer(P.ctmListLoad, P.ofd1, PLS)
                          Assert.Equal({B, A}, Rows(P))
@@ -246,10 +250,10 @@ Public Class PlaylistTests
                          Dim F = {"alpha", "bravo", "charlie", "delta", "echo", "foxtrot"}.Select(Function(N) Media(N)).ToArray()
                          Add(F)
                          Dim SelectRows = Sub(Indexes As Integer()) Ui(Sub()
-                                                                                       For I = 0 To P.lvwList.Items.Count - 1
-                                                                                           P.lvwList.Items(I).Selected = Indexes.Contains(I)
-                                                                                       Next
-                                                                                   End Sub)
+                                                                           For I = 0 To P.lvwList.Items.Count - 1
+                                                                               P.lvwList.Items(I).Selected = Indexes.Contains(I)
+                                                                           Next
+                                                                       End Sub)
                          SelectRows({1, 3})
                          Ui(Sub() P.ctmListMoveTop.PerformClick())
                          Assert.Equal({F(1), F(3), F(0), F(2), F(4), F(5)}, Rows(P))
