@@ -463,7 +463,7 @@ Partial Module modModule1
 				End If
 				
 				'If the Player setting is blank then set it to the default value
-				If (Len(PlayerData(PlayerNumber, i)) = 0 Or PlayerData(PlayerNumber, i) = Nothing) And Len(PlayerDataDef(i)) > 0 Then
+				If (Len(PlayerData(PlayerNumber, i)) = 0 Or PlayerData(PlayerNumber, i) Is Nothing) And Len(PlayerDataDef(i)) > 0 Then
 					PlayerData(PlayerNumber, i) = PlayerDataDef(i)
 				End If
 				
@@ -493,7 +493,7 @@ Partial Module modModule1
 				End If
 				
 				'If the SamplePlayer setting is blank then set it to the default value
-				If (Len(SamplePlayerData(SamplePlayerNumber, i)) = 0 Or SamplePlayerData(SamplePlayerNumber, i) = Nothing) And Len(SamplePlayerDataDef(i)) > 0 Then
+				If (Len(SamplePlayerData(SamplePlayerNumber, i)) = 0 Or SamplePlayerData(SamplePlayerNumber, i) Is Nothing) And Len(SamplePlayerDataDef(i)) > 0 Then
 					SamplePlayerData(SamplePlayerNumber, i) = SamplePlayerDataDef(i)
 				End If
 				
@@ -521,7 +521,7 @@ Partial Module modModule1
 				End If
 				
 				'If the Playlist setting is blank then set it to the default value
-				If (Len(PlaylistData(PlaylistNumber, i)) = 0 Or PlaylistData(PlaylistNumber, i) = Nothing) And Len(PlaylistDataDef(i)) > 0 Then
+				If (Len(PlaylistData(PlaylistNumber, i)) = 0 Or PlaylistData(PlaylistNumber, i) Is Nothing) And Len(PlaylistDataDef(i)) > 0 Then
 					PlaylistData(PlaylistNumber, i) = PlaylistDataDef(i)
 				End If
 				
@@ -577,7 +577,7 @@ Partial Module modModule1
 				End If
 				
 				'If the Mixer setting is blank then set it to the default value
-				If (Len(MixerData(MixerNumber, i)) = 0 Or MixerData(MixerNumber, i) = Nothing) And Len(MixerDataDef(i)) > 0 Then
+				If (Len(MixerData(MixerNumber, i)) = 0 Or MixerData(MixerNumber, i) Is Nothing) And Len(MixerDataDef(i)) > 0 Then
 					MixerData(MixerNumber, i) = MixerDataDef(i)
 				End If
 				
