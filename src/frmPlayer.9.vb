@@ -626,6 +626,9 @@ Partial Public Class frmPlayer
         Else
             Me.Hide()
             tmrDisplay.Enabled = False
+            ' Commands still queued are dropped with the window, as Command.Send drops new ones:
+            ' the quit waits until every queue is empty.
+            PlayerQueue(WindowID).Clear()
 
             ' Setting(29) holds the active window's ID, so it is cleared if it points here.
             If Setting(29) = WindowID Then 'If is active window

@@ -141,6 +141,9 @@ Partial Public Class frmPlaylist
 
         tmrDisplay.Enabled = False
         tmrSecond.Enabled = False
+        ' Commands still queued are dropped with the window, as Command.Send drops new ones:
+        ' the quit waits until every queue is empty.
+        PlaylistQueue(WindowID).Clear()
         KeyControl.ReReserveKeys()
 
         Command.SendToAll("player", "PLAYLISTCLOSED", CStr(WindowID), -1)

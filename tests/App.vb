@@ -8,6 +8,8 @@ Public Module App
 
     Public Main As frmMain
     Public EULAShownAtStart As Boolean
+    ''' <summary>The Info messages shown or queued when the start was done, before any test empties the queue.</summary>
+    Public StartMessages As List(Of String)
     Public Const AdminPassword As String = "secret"
 
     ''' <summary>
@@ -35,6 +37,7 @@ Public Module App
             Next
         Loop
         Wait(3)
+        Ui(AddressOf TieTimersToTheProgramsThread)
         EULAShownAtStart = Ui(Function() Main.rtbEULA.Visible And Main.cmdContinue.Visible)
         Ui(Sub()
                Main.chkEULAAgree.Checked = True
@@ -49,8 +52,24 @@ Public Module App
                End Sub)
         Next
         Wait(1)
+        StartMessages = Messages(0)
         Return Main
     End Function
+
+    ''' <summary>
+    ''' Mono may make the program's module, and the forms it makes, on the test thread when a test
+    ''' that reads the module is compiled, before the program's thread runs; a timer the designer
+    ''' switched on is then tied to the test thread, where it never ticks. Switched off and on
+    ''' again on the program's thread, it is tied to that thread, as it is when the program runs.
+    ''' </summary>
+    Private Sub TieTimersToTheProgramsThread()
+        Dim Flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance
+        For Each Made In GetType(modModule1).GetFields().Select(Function(F) F.GetValue(Nothing)).OfType(Of Form)()
+            For Each T In Made.GetType().GetFields(Flags).Select(Function(F) F.GetValue(Made)).OfType(Of Windows.Forms.Timer)()
+                If T.Enabled Then T.Enabled = False : T.Enabled = True
+            Next
+        Next
+    End Sub
 
     Public Function Ui(Of T)(ByVal Job As Func(Of T)) As T
         Return Main.Invoke(Job)
@@ -130,10 +149,21 @@ Public Module App
                    Next
                    Box.Controls.OfType(Of Button)().First(Function(B) B.Text.Replace("&", "") = Button).PerformClick()
                End Sub)
-            Do While Ui(Function() Box.Visible)
+            Until = Now.AddSeconds(10)
+            Do While Ui(Function() Box.Visible) And Now < Until
                 Thread.Sleep(50)
             Loop
         Next
+        ' A box the answers didn't expect is closed, so that no test after this one waits on it.
+        For Tries As Integer = 1 To 5
+            If Done.AsyncWaitHandle.WaitOne(10000) Then Exit For
+            Ui(Sub()
+                   For Each F In Application.OpenForms.Cast(Of Form)().Where(Function(B) B.Modal And B.Visible).ToArray()
+                       F.Close()
+                   Next
+               End Sub)
+        Next
+        If Not Done.IsCompleted Then Throw New TimeoutException("The job still waits after its answers")
         Main.EndInvoke(Done)
     End Sub
 

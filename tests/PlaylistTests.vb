@@ -72,10 +72,15 @@ Public Class PlaylistTests
         Settle()
     End Sub
 
-    ''' <summary>Waits until the Playlists' queues are empty and the UI thread has done its work.</summary>
+    ''' <summary>
+    ''' Waits, 20 seconds at most, until the Playlists' and Players' queues are empty and the UI
+    ''' thread has done its work.
+    ''' </summary>
     Friend Shared Sub Settle()
+        Dim Until As Date = Now.AddSeconds(20)
         Do
             Wait(0.3)
+            Assert.True(Now < Until, "Commands are still waiting in a Playlist's or Player's queue")
         Loop While Ui(Function() Enumerable.Range(0, 10).Any(Function(I) PlaylistQueue(I).Count > 0 Or PlayerQueue(I).Count > 0))
         Wait(0.3)
     End Sub

@@ -25,6 +25,8 @@ Public Class StartTests
                Assert.Equal("liveDJpro loading ...", Main.lblAppLoad.Text)
                Assert.False(Main.lblAppLoad.Visible Or Main.prgAppLoad.Visible)
            End Sub)
+        ' Other tests empty the queue, so what the start said is read as it stood then.
+        Dim Said = Function(Message As String) StartMessages.Contains(Message)
         Assert.True(Said("Good morning, welcome to liveDJpro") Or Said("Good afternoon, welcome to liveDJpro") Or Said("Good evening, welcome to liveDJpro"))
         ' The shipped configuration has counted no load yet, so this start is the first of LoadLimit.
         Assert.True(Said("In this Trial Edition, each session is limited to 120 minutes and you have " & (LoadLimit - 1) & " loads remaining"))

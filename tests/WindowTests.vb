@@ -40,6 +40,20 @@ Public Class WindowTests
            End Sub)
     End Sub
 
+    <Fact> Public Sub CloseAllLeavesNoCommandWaitingForTheClosedWindows()
+        Start()
+        Ui(Sub()
+               Window.CloseAll()
+               For i As Integer = 1 To 2
+                   Main.mnuWindowNewPlayer.PerformClick()
+                   Main.mnuWindowNewPlaylist.PerformClick()
+               Next
+               ' A closing Player tells the others, which may close next; the quit waits for every queue.
+               Main.mnuWindowCloseAll.PerformClick()
+               Assert.Equal(0, Command.TotalCommandsWaiting())
+           End Sub)
+    End Sub
+
     <Fact> Public Sub NewWindowsStopAtTheEditionsLimit()
         Start()
         Ui(Sub()
