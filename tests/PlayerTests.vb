@@ -66,6 +66,18 @@ Public Class PlayerUse
         Return Array.IndexOf(Playlist, L)
     End Function
 
+    ''' <summary>
+    ''' Takes the Players fed by Playlist L off it (an empty one left linked by another test would
+    ''' take its media first) and returns them, to be linked again afterwards; on the UI thread.
+    ''' </summary>
+    Public Shared Function Unlink(ByVal L As Integer) As Integer()
+        Dim Fed As Integer() = Enumerable.Range(0, Player.Length).Where(Function(I) PlayerData(I, 34) = L).ToArray()
+        For Each I In Fed
+            PlayerData(I, 34) = -1
+        Next
+        Return Fed
+    End Function
+
     Public Shared Sub Raise(ByVal Target As Object, ByVal Method As String, ByVal Args As EventArgs)
         Target.GetType().GetMethod(Method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Target, New Object() {Args})
     End Sub
@@ -154,6 +166,7 @@ Public Class PlayerTests
         Wait(0.5)
         Dim P As frmPlayer = Ui(Function() OpenPlayer())
         Dim ID As Integer = Array.IndexOf(Player, P)
+        Dim Fed As Integer() = Ui(Function() Unlink(L))
         Ui(Sub()
                P.CloseMedia()
                Command.Send("playlist", "ADDTOPLAYLIST|0", Files(0) & "*" & Files(1) & "*", L)
@@ -180,7 +193,12 @@ Public Class PlayerTests
                    Assert.Equal("Paused", P.sbpStatus.Text)
                End Sub)
         Finally
-            Ui(Sub() P.ctmToolPlaylistNone.PerformClick())
+            Ui(Sub()
+                   P.ctmToolPlaylistNone.PerformClick()
+                   For Each I In Fed
+                       PlayerData(I, 34) = L
+                   Next
+               End Sub)
         End Try
     End Sub
 
@@ -191,6 +209,7 @@ Public Class PlayerTests
         Wait(0.5)
         Dim P As frmPlayer = Ui(Function() OpenPlayer())
         Dim List As ListView = CType(Playlist(L), frmPlaylist).lvwList
+        Dim Fed As Integer() = Ui(Function() Unlink(L))
         Try
             Ui(Sub()
                    P.CloseMedia()
@@ -204,7 +223,12 @@ Public Class PlayerTests
                    Assert.False(InfoShown("Error: Command.Send*"))
                End Sub)
         Finally
-            Ui(Sub() P.ctmToolPlaylistNone.PerformClick())
+            Ui(Sub()
+                   P.ctmToolPlaylistNone.PerformClick()
+                   For Each I In Fed
+                       PlayerData(I, 34) = L
+                   Next
+               End Sub)
         End Try
     End Sub
 
