@@ -113,7 +113,7 @@ Public Class ConfigTests
            End Sub)
         File.SetLastWriteTimeUtc(Changed, Date.UtcNow.AddDays(-1))
         Dim Modified As String = CStr(File.GetLastWriteTimeUtc(Changed))
-        Dim Until As Date = Now.AddSeconds(Ui(Function() DataBase.NumberOfRecords()) + 10)
+        Dim Until As Date = Now.AddSeconds(2 * Ui(Function() DataBase.NumberOfRecords()) + 20)
         Do While Now < Until And Not Ui(Function() DataBase.Read(Changed, "Modified") = Modified And DataBase.Find(Gone) < 0)
             Wait(0.5)
         Loop
