@@ -202,14 +202,20 @@ Public Class QueryTests
                                        Q.ctmListAddTo.MenuItems(2 + Array.IndexOf(Playlist, P)).PerformClick()
                                        Return Q.lvwList.Items(0).SubItems(1).Text
                                    End Function)
-        Wait(1.5)
+        Dim Until As Date = Now.AddSeconds(10)
+        Do While Now < Until And Ui(Function() P.lvwList.Items.Count) = 0
+            Wait(0.5)
+        Loop
         ' The new name is typed into the rename box.
         AnswerDialog(Sub() Q.ctmListRenameFile.PerformClick(),
                      Sub(Box)
                          Box.Controls.OfType(Of TextBox).Single().Text = "opening"
                          Press(Box, "OK")
                      End Sub)
-        Wait(1)
+        Until = Now.AddSeconds(10)
+        Do While Now < Until And Ui(Function() P.lvwList.Items(0).SubItems(1).Text = OldName)
+            Wait(0.5)
+        Loop
         Ui(Sub()
                Dim NewName As String = Q.lvwList.Items(0).SubItems(1).Text
                Assert.Equal("opening", Q.lvwList.Items(0).Text)
