@@ -52,6 +52,16 @@ Public Class QueryTests
         Wait(0.5)
     End Sub
 
+    ''' <summary>
+    ''' Lets the Players link themselves to a Playlist just opened, then takes them off it, so that
+    ''' none takes the media sent to it.
+    ''' </summary>
+    Friend Shared Function FeedNoPlayer(ByVal P As frmPlaylist) As frmPlaylist
+        PlaylistTests.Settle()
+        Ui(Function() PlayerUse.Unlink(Array.IndexOf(Playlist, P)))
+        Return P
+    End Function
+
     ''' <summary>Presses a button of a dialog.</summary>
     Friend Shared Sub Press(ByVal Box As Form, ByVal Text As String)
         Box.Controls.OfType(Of Button).First(Function(B) B.Text = Text).PerformClick()
@@ -72,7 +82,7 @@ Public Class QueryTests
 
     <Fact> Public Sub QuerySearchesItsLocationsAndSendsTheFindsToAPlaylist()
         Start()
-        Dim P As frmPlaylist = OpenWindow(Main.mnuWindowNewPlaylist, Playlist)
+        Dim P As frmPlaylist = FeedNoPlayer(OpenWindow(Main.mnuWindowNewPlaylist, Playlist))
         Dim Q As frmQuery = NewQuery(MediaFolder())
         ' Active search: typing runs the search.
         Ui(Sub() Q.txtSearch.Text = "beat")
@@ -145,7 +155,7 @@ Public Class QueryTests
 
     <Fact> Public Sub TheAddModeButtonStepsThroughTheModesAndTheFindsGoWhereItSays()
         Start()
-        Dim P As frmPlaylist = OpenWindow(Main.mnuWindowNewPlaylist, Playlist)
+        Dim P As frmPlaylist = FeedNoPlayer(OpenWindow(Main.mnuWindowNewPlaylist, Playlist))
         Dim Q As frmQuery = NewQuery(MediaFolder())
         Dim ToPlaylist As MenuItem = Ui(Function() Q.ctmListAddTo.MenuItems(2 + Array.IndexOf(Playlist, P)))
         Ui(Sub()
@@ -194,7 +204,7 @@ Public Class QueryTests
     <Fact> Public Sub RenameMovesTheFileAndRenamesItInTheDatabaseAndThePlaylists()
         Start()
         Dim Folder As String = MediaFolder()
-        Dim P As frmPlaylist = OpenWindow(Main.mnuWindowNewPlaylist, Playlist)
+        Dim P As frmPlaylist = FeedNoPlayer(OpenWindow(Main.mnuWindowNewPlaylist, Playlist))
         Dim Q As frmQuery = NewQuery(Folder)
         Dim OldName As String = Ui(Function()
                                        Q.txtSearch.Text = "intro"
