@@ -181,7 +181,8 @@ Partial Module modModule1
                 Exit Function
             End If
 
-            If CurrentUser = AdminUser Then
+            ' A first start (Setting 15 still 0) opens its windows before anyone can log on.
+            If CurrentUser = AdminUser Or Setting(15) = 0 Then
                 Results = True
             ElseIf CurrentUser = "" Then
                 Results = False

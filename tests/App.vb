@@ -10,6 +10,8 @@ Public Module App
     Public EULAShownAtStart As Boolean
     ''' <summary>The Info messages shown or queued when the start was done, before any test empties the queue.</summary>
     Public StartMessages As List(Of String)
+    ''' <summary>The kinds of the windows shown once Continue was pressed at the first start.</summary>
+    Public ShownAtFirstStart As List(Of String)
     Public Const AdminPassword As String = "secret"
 
     ''' <summary>
@@ -44,6 +46,7 @@ Public Module App
                Main.cmdContinue.PerformClick()
            End Sub)
         Wait(2)
+        ShownAtFirstStart = Ui(Function() Application.OpenForms.Cast(Of Form).Where(Function(F) F.Visible).Select(Function(F) F.GetType().Name).ToList())
         For Each Pass In {1, 2}
             Ui(Sub()
                    Dim L As frmLogOn = LogOn

@@ -3,6 +3,8 @@ Public Class StartTests
     <Fact> Public Sub FirstStartShowsTheEULAThenTheMainWindowAndKeepsItsSettings()
         Start()
         Assert.True(EULAShownAtStart)
+        ' Continue opens two Players, a Mixer, a Playlist and a Query, and the Log on window.
+        Assert.Equal({"frmLogOn", "frmMixer", "frmPlayer", "frmPlayer", "frmPlaylist", "frmQuery"}, ShownAtFirstStart.Where(Function(N) N <> "frmMain").OrderBy(Function(N) N))
         Ui(Sub()
                Assert.False(Main.rtbEULA.Visible)
                Assert.True(Main.tb1.Visible)
