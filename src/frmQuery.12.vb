@@ -212,6 +212,8 @@ Partial Public Class frmQuery
                 UpdateToolBar()
                 SetUp()
             End If
+        ElseIf CommandPart(0) = "PLAYLISTDRAGDROPCOMPLETE" Then
+            ' A drag out of a Query is a copy: the results stay, as when they are sent to a Playlist.
         Else
             DebugControl.LogError("Query " & WindowID + 1 & ": Command " & CommandPart(0) & " is not recognised", 1134)
         End If

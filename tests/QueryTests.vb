@@ -87,6 +87,12 @@ Public Class QueryTests
         ' Active search: typing runs the search.
         Ui(Sub() Q.txtSearch.Text = "beat")
         Assert.Equal({"beat_it.wav", "blue_beat.ogg"}, Found(Q))
+        ' A drag from the Query adds its file; the Playlist then tells the Query the drop is done.
+        Dim M As Integer = Mark()
+        Ui(Sub() PlayerTests.Drop(P.lvwList, New DataObject("query|" & Array.IndexOf(Query, Q) & "|" & Q.lvwList.Items(0).SubItems(1).Text & "|")))
+        Wait(1.5)
+        Assert.DoesNotContain(Messages(M), Function(S) S.Contains("PLAYLISTDRAGDROPCOMPLETE"))
+        Assert.Equal(1, Ui(Function() P.lvwList.Items.Count))
         Ui(Sub()
                Dim Row As ListViewItem = Q.lvwList.Items.Cast(Of ListViewItem).First(Function(I) I.Text = "beat_it")
                Assert.Equal("Duration", Q.lvwList.Columns(3).Text)
