@@ -27,6 +27,11 @@ Public Module App
         For Each F In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "shipped"))
             File.Copy(F, Path.Combine(Data, Path.GetFileName(F)))
         Next
+        ' Mono's WinForms takes the runner's abort of the program's thread, at the end of the run, for
+        ' an error in a window: without a handler it closes the program, which waits on "Close?".
+        AddHandler Application.ThreadException, Sub(Sender, E)
+                                                    If Not TypeOf E.Exception Is ThreadAbortException Then Console.Error.WriteLine(E.Exception)
+                                                End Sub
         Dim T As New Thread(AddressOf frmMain.Main)
         T.SetApartmentState(ApartmentState.STA)
         T.IsBackground = True
