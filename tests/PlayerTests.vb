@@ -78,6 +78,14 @@ Public Class PlayerUse
         Return Fed
     End Function
 
+    ''' <summary>Takes Player P off its Playlist and links the Players Unlink took off L to it again; on the UI thread.</summary>
+    Public Shared Sub Relink(ByVal P As frmPlayer, ByVal Fed As Integer(), ByVal L As Integer)
+        P.ctmToolPlaylistNone.PerformClick()
+        For Each I In Fed
+            PlayerData(I, 34) = L
+        Next
+    End Sub
+
     Public Shared Sub Raise(ByVal Target As Object, ByVal Method As String, ByVal Args As EventArgs)
         Target.GetType().GetMethod(Method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Target, New Object() {Args})
     End Sub
@@ -193,12 +201,7 @@ Public Class PlayerTests
                    Assert.Equal("Paused", P.sbpStatus.Text)
                End Sub)
         Finally
-            Ui(Sub()
-                   P.ctmToolPlaylistNone.PerformClick()
-                   For Each I In Fed
-                       PlayerData(I, 34) = L
-                   Next
-               End Sub)
+            Ui(Sub() Relink(P, Fed, L))
         End Try
     End Sub
 
@@ -223,12 +226,7 @@ Public Class PlayerTests
                    Assert.False(InfoShown("Error: Command.Send*"))
                End Sub)
         Finally
-            Ui(Sub()
-                   P.ctmToolPlaylistNone.PerformClick()
-                   For Each I In Fed
-                       PlayerData(I, 34) = L
-                   Next
-               End Sub)
+            Ui(Sub() Relink(P, Fed, L))
         End Try
     End Sub
 
