@@ -98,11 +98,12 @@ Partial Public Class Config
             ' The text is encrypted once, written to the first path, and copied to the others, so
             ' all copies hold the same bytes. If this write fails, no copy is touched and each
             ' keeps its previous content. If one copy fails, the later ones are skipped.
-            Dim ds As New FileStream(ConfigFile(0), FileMode.Create, FileAccess.Write)
-            Dim bytearray As Byte() = TripleDES.EncryptDES(Temp, 0)
-            ds.Write(bytearray, 0, bytearray.Length)
-            ds.Flush()
-            ds.Close()
+            Using ds As New FileStream(ConfigFile(0), FileMode.Create, FileAccess.Write)
+                Dim bytearray As Byte() = TripleDES.EncryptDES(Temp, 0)
+                ds.Write(bytearray, 0, bytearray.Length)
+                ds.Flush()
+                ds.Close()
+            End Using
             For i = 1 To ConfigFile.GetUpperBound(0)
                 File.Copy(ConfigFile(0), ConfigFile(i), True)
             Next i

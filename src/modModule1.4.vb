@@ -145,11 +145,12 @@ Partial Module modModule1
             Catch Err As Exception
             End Try
             Try
-                Dim UserFileDirectory As New FileStream(FileName, FileMode.Create, FileAccess.Write)
-                Dim ByteContents() As Byte = TripleDES.EncryptDES(UserFileString, 1)
-                UserFileDirectory.Write(ByteContents, 0, ByteContents.Length)
-                UserFileDirectory.Flush()
-                UserFileDirectory.Close()
+                Using UserFileDirectory As New FileStream(FileName, FileMode.Create, FileAccess.Write)
+                    Dim ByteContents() As Byte = TripleDES.EncryptDES(UserFileString, 1)
+                    UserFileDirectory.Write(ByteContents, 0, ByteContents.Length)
+                    UserFileDirectory.Flush()
+                    UserFileDirectory.Close()
+                End Using
                 File.SetAttributes(FileName, FileAttributes.Hidden) ' Hide the file to avoid deletion
                 Return True
             Catch Err As Exception

@@ -921,11 +921,12 @@ WindowIDTooBig:
             Try
                 ' Append mode creates the file if it is missing and keeps earlier entries. Any
                 ' failure is swallowed, so logging never throws into the caller.
-                Dim fsFileStream As New FileStream(DebugFile, FileMode.Append, FileAccess.Write)
-                Dim StreamWriter As New StreamWriter(fsFileStream)
-                StreamWriter.WriteLine(TextToAdd)
-                ' Closing the writer also closes the underlying FileStream.
-                StreamWriter.Close()
+                Using fsFileStream As New FileStream(DebugFile, FileMode.Append, FileAccess.Write)
+                    Dim StreamWriter As New StreamWriter(fsFileStream)
+                    StreamWriter.WriteLine(TextToAdd)
+                    ' Closing the writer also closes the underlying FileStream.
+                    StreamWriter.Close()
+                End Using
             Catch e As Exception
             End Try
 
