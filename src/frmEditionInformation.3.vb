@@ -672,7 +672,7 @@ Partial Public Class frmEditionInformation
 
     End Sub
 
-    Private Sub lbl5Queries_ForeColorChanged(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles lbl5Queries.ForeColorChanged
+    Private Sub lbl5Queries_MouseDown(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles lbl5Queries.MouseDown
         HelpTopicID = 245
 
     End Sub
