@@ -67,7 +67,7 @@ Public Class frmFilter
         Else
             Dim iCount As Integer
             For iCount = 20 To 39
-                If chkUse(iCount).Checked Then cmbCriteria(iCount).SelectedIndex = CriteriaID
+                If chkUse(RowFromFieldID(iCount)).Checked Then cmbCriteria(iCount).SelectedIndex = CriteriaID
             Next
         End If
     End Sub
@@ -208,6 +208,7 @@ Public Class frmFilter
             ' count of 5 unchecks rows 5 to 19. Nothing changes at 20 rows.
             For iCount As Integer = FilterData(WindowID, 6) To chkUse.GetUpperBound(0)
                 chkUse(iCount).Checked = False
+                FilterData(WindowID, iCount + 40) = Val(chkUse(iCount).Checked)
             Next
             UpdateUseChecks()
         End If
@@ -809,12 +810,14 @@ Public Class frmFilter
     Private Sub ctmUseChecksCheckAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctmUseChecksCheckAll.Click
         For iCount As Integer = 0 To chkUse.GetUpperBound(0)
             If iCount <= FilterData(WindowID, 6) - 1 Then chkUse(iCount).Checked = True
+            FilterData(WindowID, iCount + 40) = Val(chkUse(iCount).Checked)
         Next
         UpdateUseChecks()
     End Sub
     Private Sub ctmUseChecksCheckNone_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctmUseChecksCheckNone.Click
         For iCount As Integer = 0 To chkUse.GetUpperBound(0)
             If iCount <= FilterData(WindowID, 6) - 1 Then chkUse(iCount).Checked = False
+            FilterData(WindowID, iCount + 40) = Val(chkUse(iCount).Checked)
         Next
         UpdateUseChecks()
     End Sub
@@ -822,6 +825,7 @@ Public Class frmFilter
         For iCount As Integer = 0 To chkUse.GetUpperBound(0)
             If iCount <= FilterData(WindowID, 6) - 1 Then
                 If chkUse(iCount).Checked Then chkUse(iCount).Checked = False Else chkUse(iCount).Checked = True
+                FilterData(WindowID, iCount + 40) = Val(chkUse(iCount).Checked)
             End If
         Next
         UpdateUseChecks()
@@ -1090,10 +1094,12 @@ Public Class frmFilter
         If StartIndex <= 19 Then
             For iCount As Integer = 0 To 19
                 txtValue(iCount).Text = ""
+                FilterData(WindowID, iCount + 140) = ""
             Next
         Else
             For iCount As Integer = 20 To 39
                 txtValue(iCount).Text = ""
+                FilterData(WindowID, iCount + 140) = ""
             Next
         End If
     End Sub
@@ -1103,7 +1109,10 @@ Public Class frmFilter
         If Not FormLoading Then FilterData(WindowID, 9) = Val(chkActiveAssignments.Checked)
     End Sub
     Private Sub chkShowToolbar_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkShowToolbar.CheckedChanged
-        If Not FormLoading Then FilterData(WindowID, 180) = Val(chkShowToolbar.Checked)
+        If Not FormLoading Then
+            FilterData(WindowID, 180) = Val(chkShowToolbar.Checked)
+            UpdateToolbar()
+        End If
     End Sub
     Private Sub chkAutoSize_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAutoSize.CheckedChanged
         If Not FormLoading Then FilterData(WindowID, 181) = Val(chkAutoSize.Checked)
