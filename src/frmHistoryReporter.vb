@@ -571,6 +571,7 @@ Public Class frmHistoryReporter
             Exit Sub
         End If
     Setting(189) = cmbUsers.SelectedItem
+    UpdateStatusBar()
     If Setting(191) <> 0 Then RunReport()
     End Sub
 
@@ -824,6 +825,11 @@ Public Class frmHistoryReporter
       ' Any failure ends the read. The rows added so far stay in the list, and the code below
       ' still unlocks the controls.
       DebugControl.LogError("An error occurred while generating the history report", 1135)
+      If Histsr IsNot Nothing Then
+        Histsr.Close()
+      ElseIf Histfs IsNot Nothing Then
+        Histfs.Close()
+      End If
     End Try
 
     ' The count includes every line read, matched or not, including lines read before an
@@ -890,7 +896,8 @@ Public Class frmHistoryReporter
   Private Sub chkNoDuplicates_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkNoDuplicates.CheckedChanged
     If FormLoading = True Then Exit Sub
         If Not User.CheckAccess(172, "enable/disable 'Don't allow duplicate files in report' on the History Reporter") Then
-            chkNoDuplicates.Checked = Processor.ChangeBoolean(chkNoDuplicates.Checked)
+            SetUp()
+            Exit Sub
         End If
         Setting(196) = Val(chkNoDuplicates.Checked)
         If Setting(191) <> 0 Then RunReport()
@@ -900,7 +907,8 @@ Public Class frmHistoryReporter
     If FormLoading = True Then Exit Sub
 
         If Not User.CheckAccess(171, "enable/disable 'Populate database columns' on the History Reporter") Then
-            chkPopulateDBColumns.Checked = Processor.ChangeBoolean(chkPopulateDBColumns.Checked)
+            SetUp()
+            Exit Sub
         End If
         Setting(195) = Val(chkPopulateDBColumns.Checked)
         If Setting(191) <> 0 Then RunReport()
