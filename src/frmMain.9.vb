@@ -97,7 +97,7 @@ Partial Public Class frmMain
                 End If
             Next
         End If
-        If ErrorCount > 0 Then
+        If ErrorCount >= 0 Then
             ShowError("The folder check for " & Application.ProductName & " failed on your system. Please check with the vendor quoting error code " & ErrorCount & ".", 273)
         End If
         Return ErrorCount
