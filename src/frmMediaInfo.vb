@@ -273,9 +273,9 @@ Public Class frmMediaInfo
             txtNotes.Text = DataBase.Read(CurrentFileName, "Notes")
             Dim MyRating As String
             MyRating = DataBase.Read(CurrentFileName, "Rating")
-            ' Any stored rating of 0 or less, above 100, or non-numeric (Val gives 0) shows as "[
-            ' Not set ]". A stored 0 therefore reads back as not set.
-            If Val(MyRating) <= 0 Or Val(MyRating) > 100 Then
+            ' Any stored rating below 0 or above 100 shows as "[ Not set ]". Other values are
+            ' looked up in the list, and a value not found there also shows as not set.
+            If Val(MyRating) < 0 Or Val(MyRating) > 100 Then
                 cmbRating.SelectedIndex = 0
             Else
                 Dim MyIndex As Integer
