@@ -146,6 +146,7 @@ Partial Public Class frmMixer
             gr.DrawString("Media start", InfoFont, Brushes.Yellow, pb1.Width - 60, v1)
             v1 = v1 + 10
             gr.DrawString("Progress", InfoFont, Brushes.Black, pb1.Width - 60, v1)
+            InfoFont.Dispose()
         End If
 
         ' draw the shadow triggers
@@ -168,7 +169,15 @@ Partial Public Class frmMixer
         gr.DrawLine(StartMediaPen, X3, 0, X3, pb1.Height)
         MixerData(WindowID, 83) = MixerData(WindowID, 91) + nudFadeOutStart.Value
         MixerData(WindowID, 84) = MixerData(WindowID, 91) + nudFadeInStart.Value
+        gr.Dispose()
+        FadeOutPen.Dispose()
+        FadeInPen.Dispose()
+        TriggerPen.Dispose()
+        StartMediaPen.Dispose()
+        PositionPen.Dispose()
+        Dim OldImage As Image = pb1.Image
         pb1.Image = canvas
+        If OldImage IsNot Nothing Then OldImage.Dispose()
     End Sub
     Private Sub UpdateStatusBars()
         ' provides info in the status bars of the window
