@@ -106,11 +106,15 @@ Partial Public Class frmPlayer
 	
     Private Sub chkRemoveNotDependent_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRemoveNotDependent.CheckedChanged
 		
+		If FormLoading = True Then Exit Sub
+		
 		PlayerData(WindowID, 62) = Val(chkRemoveNotDependent.Checked)
 		
 	End Sub
 	
     Private Sub chkRemoveDependent_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkRemoveDependent.CheckedChanged
+		
+		If FormLoading = True Then Exit Sub
 		
 		PlayerData(WindowID, 63) = Val(chkRemoveDependent.Checked)
 		
