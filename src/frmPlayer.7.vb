@@ -338,7 +338,7 @@ Partial Public Class frmPlayer
 
         'control visibility
 
-        If Setting(94 + PlayerData(WindowID, 4)) <> 0 Then
+        If PlayerData(WindowID, 4) >= 0 AndAlso Setting(94 + PlayerData(WindowID, 4)) <> 0 Then
 
             ' Flag 94 plus PlayerData(WindowID, 4) selects the narrow 24 px meter. Otherwise the
             ' meter is 48 px.

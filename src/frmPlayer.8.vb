@@ -375,7 +375,7 @@ Partial Public Class frmPlayer
             Media1.DisplayVUMeter.ColorPeaks(0) = SystemColors.Highlight
             ' Setting(94 plus the value at index 4) chooses LED bands when non-zero, analog bands
             ' otherwise.
-            If Setting(94 + PlayerData(WindowID, 4)) <> 0 Then
+            If PlayerData(WindowID, 4) >= 0 AndAlso Setting(94 + PlayerData(WindowID, 4)) <> 0 Then
                 Media1.DisplayVUMeter.BandType(0) = AudioDjStudio.enumVuBandsMode.MONO_LED
             Else
                 Media1.DisplayVUMeter.BandType(0) = AudioDjStudio.enumVuBandsMode.MONO_ANALOG

@@ -184,7 +184,7 @@ Partial Public Class frmPlayer
 
         ' A non-zero Setting(94 + device) marks that output device as mono. It is passed as the
         ' last argument of LoadSound.
-        If Setting(94 + PlayerData(WindowID, 4)) <> 0 Then
+        If PlayerData(WindowID, 4) >= 0 AndAlso Setting(94 + PlayerData(WindowID, 4)) <> 0 Then
             UseSpecialOutputDevice = True
         Else
             UseSpecialOutputDevice = False
@@ -207,6 +207,9 @@ Partial Public Class frmPlayer
             ' CloseMedia. CloseMedia only closes the sound when this name is set.
             PlayerData(WindowID, 14) = FileName
             SeekAndPause(0)
+            If Len(PlayerData(WindowID, 14)) = 0 Then
+                Exit Sub
+            End If
 
             DataBase.Write(FileName, "Duration", CStr(Duration))
             NumberOfTimesLoaded = Val(DataBase.Read(FileName, "Loaded"))
@@ -222,8 +225,11 @@ Partial Public Class frmPlayer
         Else
 
             ' PlayerData(WindowID, 14) still holds the previously loaded name here, if any. So a
-            ' failed load also closes the old sound and clears the name. With nothing loaded
-            ' before, only the toolbar buttons are reset.
+            ' failed load also closes the old sound and clears the name. If the load call itself
+            ' succeeded, the name is set first so the new sound is closed too.
+            If LoadErrorCode >= 0 Then
+                PlayerData(WindowID, 14) = FileName
+            End If
             CloseMedia()
 
             Info.QueueMessage(Processor.PathFormat(FileName, False, 0, True, True) & " couldn't be loaded", 968)
