@@ -92,7 +92,7 @@ Partial Public Class frmPlaylist
                 Proc.Progress("Populating fields of Playlist " & (WindowID + 1) & " from database", lvwList.Items.Count - 1, I)
                 ' DoEvents keeps the window responsive while each row is filled from the database.
                 System.Windows.Forms.Application.DoEvents()
-                DataBase.PopulateListViewRow(lvwList, I)
+                If I <= lvwList.Items.Count - 1 Then DataBase.PopulateListViewRow(lvwList, I)
             Next
             Proc.Hide("Populating fields of Playlist " & (WindowID + 1) & " from database")
         End If
