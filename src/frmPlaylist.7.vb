@@ -658,9 +658,9 @@ Partial Public Class frmPlaylist
                     For LoopCounter2 = 0 To lvwList.Columns.Count - 1
                         If lvwList.Columns(LoopCounter2).Width > 0 Then
                             If LineString = "" Then
-                                LineString = lvwList.Items(LoopCounter).SubItems(LoopCounter2).Text
+                                LineString = CsvField(lvwList.Items(LoopCounter).SubItems(LoopCounter2).Text)
                             Else
-                                LineString = LineString & "," & lvwList.Items(LoopCounter).SubItems(LoopCounter2).Text
+                                LineString = LineString & "," & CsvField(lvwList.Items(LoopCounter).SubItems(LoopCounter2).Text)
                             End If
                         End If
                     Next LoopCounter2
@@ -675,7 +675,20 @@ Partial Public Class frmPlaylist
             ' *****
             ' Handle errors
             SaveList = err.Message
+            If OutWriter IsNot Nothing Then
+                Try
+                    OutWriter.Close()
+                Catch
+                End Try
+            End If
         End Try
+    End Function
+
+    Private Function CsvField(ByVal Value As String) As String
+        If InStr(Value, ",") > 0 Or InStr(Value, """") > 0 Then
+            Return """" & Replace(Value, """", """""") & """"
+        End If
+        Return Value
     End Function
 
     ' ********************************************************************************

@@ -412,6 +412,7 @@ Partial Module modModule1
                 LogWriter.Close()
 
             Catch ex As Exception
+                Try : LogFile.Close() : Catch Err As Exception : End Try
                 DebugControl.LogError("Unable to add data to history file", ErrorEventID.HistoryFileWriteFailed)
             End Try
 
@@ -682,6 +683,7 @@ Partial Module modModule1
                 Return ""
 
             Catch ex As Exception
+                Try : FilterFile.Close() : Catch Err As Exception : End Try
                 Return ex.Message
             End Try
 
