@@ -183,7 +183,7 @@ Partial Public Class frmPlaylist
         If FormLoading Then Exit Sub
         ' Tab 1 is the Settings tab. Without access the selection returns to tab 0, which raises
         ' this event again.
-        If tc1.SelectedIndex = 1 And User.CheckAccess(102, "view the Settings tab of a Playlist") = False Then tc1.SelectedIndex = 0
+        If tc1.SelectedIndex = 1 AndAlso User.CheckAccess(102, "view the Settings tab of a Playlist") = False Then tc1.SelectedIndex = 0
         PositionAndSizeObjects()
     End Sub
 

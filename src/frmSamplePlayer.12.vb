@@ -150,9 +150,7 @@ Partial Public Class frmSamplePlayer
         ' Keeps the access check from firing while the form sets up its own tabs.
         If FormLoading = True Then Exit Sub
 
-        ' And evaluates both sides, so CheckAccess runs on every tab change, not only when index 1
-        ' is chosen.
-        If tab1.SelectedIndex = 1 And User.CheckAccess(64, "access the Sample Player Settings") = False Then
+        If tab1.SelectedIndex = 1 AndAlso User.CheckAccess(64, "access the Sample Player Settings") = False Then
             ' Setting SelectedIndex raises this event again. With index 0 the first test is false,
             ' so it does not loop.
             tab1.SelectedIndex = 0
