@@ -19,6 +19,7 @@ Partial Public Class frmPreferences
             Info.QueueMessage("Couldn't open Preferences Window", 1063)
             DebugControl.LogError("Preferences Window could not be opened because the Media Player failed to initialise", 172)
             Me.Close()
+            Exit Sub
         End Try
 
         ' Runs before setup so that no output check box gets an empty caption.
@@ -272,6 +273,7 @@ Partial Public Class frmPreferences
             chkDBModified.Enabled = False
             chkDBLocate.Enabled = False
             chkDBRemoveMissing.Enabled = False
+            chkDBExtendSearch.Enabled = False
         Else
             chkDBOffAir.Enabled = True
             chkDBModified.Enabled = True
