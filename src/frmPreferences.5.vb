@@ -185,12 +185,12 @@ Partial Public Class frmPreferences
         Dim newpassword2 As String = InputBox("Type the password again to verify", "Verify unlock password")
         newpassword2 = Trim(newpassword2)
 
-        If Len(newpassword1) = 0 Then
+        If Len(newpassword2) = 0 Then
             Info.QueueMessage("Unlock password not set", MessageCodes.MessUnlockPasswordNotSetEmpty)
             Exit Sub
         End If
 
-        ' A cancelled verify box gives an empty string, which fails this match.
+        ' A cancelled verify box gives an empty string, which the check above catches.
         If newpassword1 <> newpassword2 Then
             Info.QueueMessage("Passwords did not match. Unlock password not set", MessageCodes.MessUnlockPasswordNotSetDueToConfirmation)
             Exit Sub
