@@ -115,6 +115,10 @@ Partial Public Class frmQuery
                 lvwLocations.Items.Add(Drives.Item(i))
             Next
             RemoveDuplicateLocations()
+            ' Still needed when duplicate removal is off, because RemoveDuplicateLocations then exits
+            ' without saving or updating the status bar.
+            UpdateLocationsStatusBar()
+            SaveLocationsInString()
 
             ' Compares with the count from before the drives were added, a change
             ' RemoveDuplicateLocations cannot see on its own.
@@ -409,6 +413,8 @@ Partial Public Class frmQuery
                         If i <> j And Len(lvwRecent.Items(i).Text) >= Len(lvwRecent.Items(j).Text) Then
                             If InStr(LCase(lvwRecent.Items(i).Text), LCase(lvwRecent.Items(j).Text)) > 0 Then
                                 lvwRecent.Items(j).Remove()
+                                If j < i Then i -= 1
+                                j -= 1
                             End If
                         End If
                     End If
