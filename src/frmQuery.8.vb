@@ -194,7 +194,7 @@ Partial Public Class frmQuery
                     ' Folders of 260 characters or more are skipped. Folders with the read-only
                     ' attribute are also skipped, except a path of exactly 3 characters, such as
                     ' "C:\".
-                    If Len(SearchFolder) < 260 AndAlso (Not CBool(File.GetAttributes(SearchFolder) And FileAttributes.ReadOnly) Or Len(SearchFolder) = 3) Then
+                    If Len(SearchFolder) < 260 AndAlso (Not FolderIsReadOnly(SearchFolder) Or Len(SearchFolder) = 3) Then
                         Dim Folder As String
                         Dim SubFolder As String
                         ' Any exception while listing this folder abandons the rest of it. If
@@ -310,6 +310,15 @@ Partial Public Class frmQuery
             Me.RemoveDuplicateRecentText()
         End If
     End Sub
+
+    Private Function FolderIsReadOnly(ByVal FolderPath As String) As Boolean
+        ' A folder whose attributes cannot be read is treated as read-only.
+        Try
+            Return CBool(File.GetAttributes(FolderPath) And FileAttributes.ReadOnly)
+        Catch Ex As System.Exception
+            Return True
+        End Try
+    End Function
 #End Region
 
 #Region " - List Tab - "
