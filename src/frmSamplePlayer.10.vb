@@ -382,12 +382,15 @@ Partial Public Class frmSamplePlayer
     End Sub
 
     Private Sub ctmSampleIDsKeyboardAssignmentAutoAssign_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctmSampleIDsKeyboardAssignmentAutoAssign.Click
+        If User.CheckAccess(53, "change Sample ID keyboard assignments") = False Then Exit Sub
+
         Dim NewIDKey As Integer, Index As Integer
         Index = Processor.GetContextIndex(sender, SampleID)
         ' A key is assigned only when the ID has none. Otherwise the user is told it already has
         ' one.
         If Val(SamplePlayerData(WindowID, Index + 15)) < 1 Then
             NewIDKey = KeyControl.GetNextAvailableKey(0)
+            If NewIDKey < 1 Then Exit Sub
             SamplePlayerData(WindowID, Index + 15) = NewIDKey
             KeyControl.ReserveKey(NewIDKey)
             UpdateSampleIDs()

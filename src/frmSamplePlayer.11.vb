@@ -7,12 +7,14 @@ Partial Public Class frmSamplePlayer
 	
     Private Sub ctmColumnSelectorsKeyboardAssignmentsAutoAssign_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctmColumnSelectorsKeyboardAssignmentsAutoAssign.Click
         'User wants the column id to be auto-assigned a keyboard key
+        If User.CheckAccess(53, "change Column ID keyboard assignments") = False Then Exit Sub
         'Get the clicked context menu index
         Dim ListIndex As Integer = Processor.GetContextIndex(CType(sender, MenuItem), Col)
         'Can we auto-assign this?
         If Val(SamplePlayerData(WindowID, 35 + ListIndex)) < 1 Then
             'yes
             Dim NextKey As Integer = KeyControl.GetNextAvailableKey(1)
+            If NextKey < 1 Then Exit Sub
             'Assign this key
             SamplePlayerData(WindowID, 35 + ListIndex) = NextKey
             'Reserve key
