@@ -26,7 +26,7 @@ Partial Public Class frmSamplePlayer
         End If
 
         ' get user to confirm the request
-        Result = MsgBox("Clear all Sample's from this Sample Bank?", MsgBoxStyle.Question & MsgBoxStyle.YesNo, "Clear all")
+        Result = MsgBox("Clear all Sample's from this Sample Bank?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Clear all")
 
         ' if user asks to delete
         If Result = MsgBoxResult.Yes Then
