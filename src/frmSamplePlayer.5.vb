@@ -308,7 +308,7 @@ Partial Public Class frmSamplePlayer
     End Sub
     Private Sub SampleIDClicked(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.Focus()
-        If User.CheckAccess(AccessControlOption.SamplePlayerStop, "play Sample's") = False Then
+        If User.CheckAccess(AccessControlOption.SamplePlayerPlay, "play Sample's") = False Then
             Exit Sub
         End If
         Dim Item As Button = CType(sender, Button)
@@ -461,9 +461,8 @@ Partial Public Class frmSamplePlayer
                         End If
                     End If
                     If (Len(SampleFile(SamplePlayerData(WindowID, 6), Col, Row))) < 1 And SearchBegunYet = True Then
-                        ' A failed load leaves MediaPointer where it is, so the same path is tried
-                        ' again in the next empty slot. Only a successful load moves on to the
-                        ' next file.
+                        ' A failed load also moves MediaPointer on, so the next empty slot tries
+                        ' the next file.
                         LoadResult = LoadSample(Commands(MediaPointer), Col, Row)
                         If LoadResult = True Then
                             SampleCount = SampleCount + 1
@@ -475,6 +474,10 @@ Partial Public Class frmSamplePlayer
                             End If
                         Else
                             SampleFailCount = SampleFailCount + 1
+                            MediaPointer = MediaPointer + 1
+                            If MediaPointer > Commands.GetUpperBound(0) Then
+                                Exit For
+                            End If
                         End If
                     End If
                 Next
@@ -513,6 +516,10 @@ Partial Public Class frmSamplePlayer
                             End If
                         Else
                             SampleFailCount = SampleFailCount + 1
+                            MediaPointer = MediaPointer + 1
+                            If MediaPointer > Commands.GetUpperBound(0) Then
+                                Exit For
+                            End If
                         End If
                     End If
                 Next
@@ -564,6 +571,10 @@ Partial Public Class frmSamplePlayer
                             End If
                         Else
                             SampleFailCount = SampleFailCount + 1
+                            MediaPointer = MediaPointer + 1
+                            If MediaPointer > Commands.GetUpperBound(0) Then
+                                Exit For
+                            End If
                         End If
                     End If
                 End If
