@@ -284,12 +284,12 @@ Partial Public Class frmSamplePlayer
         SampID = ColRowToSampID(SamplePlayerData(WindowID, 99), RowID)
         ' The cell in the selected column of this row is preferred when it has a file and is idle.
         ' Otherwise the first idle cell with a file, from left to right, is played.
-        If (SamplePlayerData(WindowID, 99) >= 0) And Len(SampleFile(SamplePlayerData(WindowID, 6), SamplePlayerData(WindowID, 99), RowID)) > 0 And MediaIDOfPlayingSample(SampID) = -1 Then
+        If (SamplePlayerData(WindowID, 99) >= 0) AndAlso Len(SampleFile(SamplePlayerData(WindowID, 6), SamplePlayerData(WindowID, 99), RowID)) > 0 AndAlso MediaIDOfPlayingSample(SampID) = -1 Then
             PlaySample(SamplePlayerData(WindowID, 6), SampID)
         Else
             For X = 0 To BankWidthUBound
                 SampID = ColRowToSampID(X, RowID)
-                If Len(SampleFile(SamplePlayerData(WindowID, 6), X, RowID)) > 0 And X <= (SampleBankWidth(SamplePlayerData(WindowID, 6)) + 1) And MediaIDOfPlayingSample(SampID) = -1 Then
+                If Len(SampleFile(SamplePlayerData(WindowID, 6), X, RowID)) > 0 And X < SampleBankWidth(SamplePlayerData(WindowID, 6)) And MediaIDOfPlayingSample(SampID) = -1 Then
                     PlaySample(SamplePlayerData(WindowID, 6), SampID)
                     Exit Sub
                 End If
@@ -323,7 +323,7 @@ Partial Public Class frmSamplePlayer
                 R = Media1.LoadSound(X, Filename)
                 DebugControl.LogMediaError(R, "Sample Player " & WindowID + 1, "PlaySample")
 
-                SetOutputDevice()
+                MediaControl.SetOutputDevice(Media1, SamplePlayerData(WindowID, 93), CShort(X))
 
                 'Play it.
                 W = Media1.PlaySound(X)
