@@ -317,7 +317,7 @@ Partial Public Class frmSamplePlayer
             ' Item X stands for a width of X + 1, so item 0 is width 1. The height menu below uses
             ' the same rule.
             For X = 0 To ctmtb1Width.MenuItems.Count - 1
-                If SampleBankWidth(SamplePlayerData(WindowID, 6)) = X + 1 Then
+                If Setting(71) <> 0 AndAlso SamplePlayerData(WindowID, 6) >= 0 AndAlso SampleBankWidth(SamplePlayerData(WindowID, 6)) = X + 1 Then
                     ctmtb1Width.MenuItems(X).Checked = True
                 Else
                     ctmtb1Width.MenuItems(X).Checked = False
@@ -325,7 +325,7 @@ Partial Public Class frmSamplePlayer
             Next X
 
             For X = 0 To ctmtb1Height.MenuItems.Count - 1
-                If SampleBankHeight(SamplePlayerData(WindowID, 6)) = X + 1 Then
+                If Setting(71) <> 0 AndAlso SamplePlayerData(WindowID, 6) >= 0 AndAlso SampleBankHeight(SamplePlayerData(WindowID, 6)) = X + 1 Then
                     ctmtb1Height.MenuItems(X).Checked = True
                 Else
                     ctmtb1Height.MenuItems(X).Checked = False
