@@ -219,7 +219,7 @@ Partial Public Class frmSamplePlayer
             SamplePlayerData(WindowID, Counter) = SamplePlayerDataDef(Counter)
         Next
         UpdateToolBar()
-        Info.QueueMessage("All Sample Player " & WindowID & " tool bar buttons set to default text mode", 1117)
+        Info.QueueMessage("All Sample Player " & WindowID + 1 & " tool bar buttons set to default text mode", 1117)
     End Sub
 
     Private Sub ctmtb1EditButtonTextMode_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctmtb1EditButtonTextMode.Click
@@ -474,7 +474,7 @@ Partial Public Class frmSamplePlayer
         '   confirm
         Dim Result As MsgBoxResult
         Dim Count As Integer
-        Result = MsgBox("Really remove all empty Sample Banks?", CInt(vbExclamation & vbYesNo), "Remove empty Sample Banks?")
+        Result = MsgBox("Really remove all empty Sample Banks?", vbExclamation Or vbYesNo, "Remove empty Sample Banks?")
         Dim Removed As Integer
         If Result = MsgBoxResult.Yes Then
             ' Setting(71) is the bank count. The walk goes from the last bank down, so if removing
@@ -539,7 +539,7 @@ Partial Public Class frmSamplePlayer
         '   confirm
         Dim Result As MsgBoxResult
         Dim Counter As Integer
-        Result = MsgBox("Really remove " & Setting(71) & " sample " & Processor.Plural("bank", CInt(Setting(71))) & "?", CInt(vbExclamation & vbYesNo), "Remove all Sample Banks?")
+        Result = MsgBox("Really remove " & Setting(71) & " sample " & Processor.Plural("bank", CInt(Setting(71))) & "?", vbExclamation Or vbYesNo, "Remove all Sample Banks?")
         If Result = MsgBoxResult.Yes Then
             '   blank all naming fields
             For Counter = 0 To SampleBankName.GetUpperBound(0)
