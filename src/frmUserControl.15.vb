@@ -70,9 +70,9 @@ Partial Public Class frmUserControl
         CfgData = UserData(200)
         idx = Processor.FindInCombo(cmbConfig, CfgData)
 
-        ' Index 2 and above is selected silently. Any lower value from FindInCombo falls back to
+        ' Index 3 and above is selected silently. Any lower value from FindInCombo falls back to
         ' entry 0.
-        If idx >= 2 Then
+        If idx > 2 Then
             LoadingUserConfigs = True
             cmbConfig.SelectedIndex = idx
             LoadingUserConfigs = False
