@@ -460,6 +460,7 @@ Partial Module modModule1
                     Return True
                 Catch ex As Exception
                     DebugControl.LogError("Failed to open database with message '" & ex.Message & "'", 190)
+                    con.Close()
                     DatabaseLoaded = False
                     Return False
                 End Try

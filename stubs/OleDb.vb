@@ -24,6 +24,10 @@ Public Class OleDbConnection
     Public Sub Open()
         Sqlite.Open()
     End Sub
+
+    Public Sub Close()
+        Sqlite.Close()
+    End Sub
 End Class
 
 Public Class OleDbDataAdapter
