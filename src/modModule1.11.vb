@@ -244,25 +244,29 @@ Partial Module modModule1
 
                     Application.DoEvents()
 
-                    ' check files
-                    Files = Directory.GetFiles(LocationToSearch, "*.*")
-                    For Each f In Files
-                        Application.DoEvents()
-                        ' Both names go through the same PathFormat call and LCase, so the match
-                        ' ignores case.
-                        If FileToFind = LCase(Processor.PathFormat(f, False, 0, True, True)) Then Return f
-                    Next
-
-                    ' add the other folders to our list
-                    If RecurseDirectories = True Then
-                        Application.DoEvents()
-                        SubFolders = Directory.GetDirectories(LocationToSearch)
-                        For Each sf In SubFolders
+                    Try
+                        ' check files
+                        Files = Directory.GetFiles(LocationToSearch, "*.*")
+                        For Each f In Files
                             Application.DoEvents()
-                            Application.DoEvents()
-                            LocationView.Items.Add(Processor.ValidatePath(sf))
+                            ' Both names go through the same PathFormat call and LCase, so the match
+                            ' ignores case.
+                            If FileToFind = LCase(Processor.PathFormat(f, False, 0, True, True)) Then Return f
                         Next
-                    End If
+
+                        ' add the other folders to our list
+                        If RecurseDirectories = True Then
+                            Application.DoEvents()
+                            SubFolders = Directory.GetDirectories(LocationToSearch)
+                            For Each sf In SubFolders
+                                Application.DoEvents()
+                                Application.DoEvents()
+                                LocationView.Items.Add(Processor.ValidatePath(sf))
+                            Next
+                        End If
+                    Catch ex As UnauthorizedAccessException
+                        ' folder cannot be read, so skip it
+                    End Try
                 End If
             Loop
 
