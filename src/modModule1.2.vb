@@ -309,7 +309,7 @@ Partial Module modModule1
             A = InStr(XMLFile, TempString)
             If A Then
                 A = A + Len(TempString)
-                B = InStr(A + 1, XMLFile, "<")
+                B = InStr(A, XMLFile, "<")
                 If B = 0 Or B <= A Then
                 Else
                     Return Mid(XMLFile, A, B - A)
@@ -603,6 +603,7 @@ Partial Module modModule1
             If InStr(Text, "<") > 0 Then Valid = False
             If InStr(Text, ">") > 0 Then Valid = False
             If InStr(Text, "|") > 0 Then Valid = False
+            If InStr(Text, Chr(34)) > 0 Then Valid = False
             Return Valid
         End Function
 
@@ -626,8 +627,8 @@ Partial Module modModule1
                 Drive = Microsoft.VisualBasic.Left(PathName, A + 1)
                 PathName = Microsoft.VisualBasic.Right(PathName, Len(PathName) - Len(Drive))
             End If
-            ' The extension is taken from the last dot anywhere in the remaining path, not only in
-            ' the file name.
+            ' The extension is taken from the last dot in the file name only, not from the
+            ' folder part.
             Extension = FileExtension(PathName)
             If Len(Extension) > 0 Then
                 Extension = "." & Extension
@@ -687,9 +688,9 @@ Partial Module modModule1
         End Function
 
         Public Shared Function IsAcceptedFileExt(ByVal FileExt As String) As Boolean
-            ' The lowercased extension must appear in AcceptedFiles followed by "|".
+            ' The lowercased extension must appear whole in AcceptedFiles, as ".ext|".
             FileExt = LCase(FileExt & "|")
-            If InStr(AcceptedFiles, FileExt) > 0 Then
+            If InStr("|" & AcceptedFiles, "|." & FileExt) > 0 Then
                 Return True
             Else
                 Return False
@@ -709,6 +710,7 @@ Partial Module modModule1
             FileExtension = ""
             If Len(FileName) > 0 Then
                 For A = Len(FileName) To 1 Step -1
+                    If Mid(FileName, A, 1) = "\" Or Mid(FileName, A, 1) = "/" Then Exit For
                     If Mid(FileName, A, 1) = "." Then
                         Return Microsoft.VisualBasic.Right(FileName, Len(FileName) - A)
                     End If
