@@ -67,6 +67,7 @@ Partial Module modModule1
                 Return UserList
 
             Catch ex As Exception
+                Return UserList
             End Try
 
         End Function
