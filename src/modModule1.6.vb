@@ -66,6 +66,7 @@ Partial Module modModule1
             Dim CFileHeader As String
             Dim CFileVersion As Integer
             Dim ConfigFilesValidated As Boolean
+            Dim LoadError As System.Exception = Nothing
 
 
             ' Defaults go in first, so anything the file lacks, or a load that fails, leaves
@@ -113,11 +114,14 @@ Partial Module modModule1
 
                         If CFileHeader = ConfigHeader And CFileVersion = ConfigVersion Then
                             ' Later copies are not read once one matches.
+                            LoadError = Nothing
                             Exit For
                         End If
                     End If
                 Catch ex As System.IO.FileNotFoundException
+                    LoadError = ex
                 Catch ex As Exception
+                    LoadError = ex
                 End Try
 
             Next X
@@ -250,6 +254,7 @@ Partial Module modModule1
                 FillNewSettings()
 
             End If
+            Return LoadError
         End Function
 
     End Class
