@@ -244,7 +244,7 @@ Partial Module modModule1
             ' Each selected row swaps its text and selection with the row above, so the Selected
             ' flag follows the moved text. Example: A, B*, C* becomes B*, C*, A.
             For i = 0 + 1 To lvw.Items.Count - 1
-                If lvw.Items.Item(i).Selected = True And i > 0 Then
+                If lvw.Items.Item(i).Selected = True And i > 0 And lvw.Items.Item(i - 1).Selected = False Then
                     StringHolder = lvw.Items.Item(i - 1).Text
                     BooleanHolder = lvw.Items.Item(i - 1).Selected
                     lvw.Items.Item(i - 1).Text = lvw.Items.Item(i).Text
@@ -279,7 +279,7 @@ Partial Module modModule1
             ' becomes C, A*, B*.
             For i = lvw.Items.Count - 2 To 0 Step -1
 
-                If lvw.Items.Item(i).Selected = True And i < lvw.Items.Count - 1 Then
+                If lvw.Items.Item(i).Selected = True And i < lvw.Items.Count - 1 And lvw.Items.Item(i + 1).Selected = False Then
                     StringHolder = lvw.Items.Item(i + 1).Text
                     BooleanHolder = lvw.Items.Item(i + 1).Selected
                     lvw.Items.Item(i + 1).Text = lvw.Items.Item(i).Text
