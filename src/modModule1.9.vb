@@ -502,7 +502,7 @@ Partial Module modModule1
             ' PositionInIndex is zero-based, so position 1 starts at character 6.
             Dim MinLengthRequirement As Integer = (PositionInIndex * 5) + 1
             'Make sure that the minimum required key index exists
-            If MinLengthRequirement > Len(KeyOrder(KeyIndex)) - 4 Then Return 0
+            If MinLengthRequirement > Len(KeyOrder(KeyIndex)) - 3 Then Return 0
             'Read the sepcific order
             Return CInt(Val(Mid(KeyOrder(KeyIndex), MinLengthRequirement, 4)))
         End Function
