@@ -7,7 +7,7 @@ Imports Microsoft.Win32
 
 Partial Module modModule1
 
-    Public ReleaseDate As Date = "11/06/2006"
+    Public ReleaseDate As Date = #11/6/2006#
     Public AppMajor As Integer = 1
     Public AppMinor As Integer = 0
     Public AppBuild As Integer = 526
