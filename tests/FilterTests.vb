@@ -51,6 +51,11 @@ Public Class FilterTests
                Q.ctmListStartSearch.PerformClick()
            End Sub)
         Assert.Equal({"take_five.wav"}, QueryTests.Found(Q))
+        ' Check none takes the row out of what is saved, not only off the screen.
+        Ui(Sub()
+               F.ctmUseChecksCheckNone.PerformClick()
+               Assert.Equal(0, CInt(FilterData(ID, 40)))
+           End Sub)
         ' A closed Filter is taken off the Queries using it.
         Ui(Sub() F.Close())
         Wait(1)

@@ -105,6 +105,15 @@ Public Class HistoryTests
                 Reporter.radAirAny.Checked = True
                 Reporter.chkNoDuplicates.Checked = True
                 Assert.Equal({"a.wav", "c.wav"}, Listed())
+                ' A user without the right has the box put back as it was.
+                Dim Right As Object = UserData(172)
+                CurrentUser = "dj" : UserData(172) = 0
+                Try
+                    Reporter.chkNoDuplicates.Checked = False
+                Finally
+                    CurrentUser = AdminUser : UserData(172) = Right
+                End Try
+                Assert.True(Reporter.chkNoDuplicates.Checked)
                 Reporter.radDateRangeRange.Checked = True
                 Reporter.dtpDateFrom.Value = #1/11/2026#
                 Reporter.dtpDateTo.Value = #1/12/2026#

@@ -53,7 +53,12 @@ Public Class MediaInfoTests
                    Assert.Equal("80", M.cmbRating.Text)
                    Assert.Equal("Opener", M.txtNotes.Text)
                    Assert.Equal("5", M.txtPlayed.Text)
+                   ' A stored rating of 0 is shown as 0, not as not set.
+                   DataBase.Write(F, "Rating", "0")
+                   Command.Send("mediainfo", "ADDFILES", F, -1)
                End Sub)
+            Wait(0.5)
+            Assert.Equal("0", Ui(Function() M.cmbRating.Text))
         Finally
             Ui(Sub()
                    M.chkEditAdditional.Checked = Edit(0) <> 0

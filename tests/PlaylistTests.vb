@@ -139,6 +139,11 @@ Public Class PlaylistTests
                          Add(A, B, C)
                          Assert.Equal({A, B, C}, Rows(P))
                          Assert.Equal("0 / 3", Ui(Function() P.sbpItems.Text))
+                         ' A file without an extension isn't taken.
+                         Dim Readme = Path.Combine(Path.GetDirectoryName(A), "readme")
+                         File.WriteAllText(Readme, "")
+                         Add(Readme)
+                         Assert.Equal({A, B, C}, Rows(P))
 
                          Dim M3U = Path.Combine(Path.GetDirectoryName(A), "set.m3u")
                          ClickAndAnswer(P.ctmListSaveAs, P.sfd1, M3U)
@@ -268,6 +273,12 @@ Public Class PlaylistTests
                          SelectRows({2})
                          Ui(Sub() P.ctmListMoveUp.PerformClick())
                          Ui(Sub() P.ctmListMoveDown.PerformClick())
+                         Ui(Sub() P.ctmListMoveDown.PerformClick())
+                         Assert.Equal({F(3), F(0), F(4), F(2), F(5), F(1)}, Rows(P))
+                         ' Rows selected at the top or the bottom keep their order.
+                         SelectRows({0, 1})
+                         Ui(Sub() P.ctmListMoveUp.PerformClick())
+                         SelectRows({4, 5})
                          Ui(Sub() P.ctmListMoveDown.PerformClick())
                          Assert.Equal({F(3), F(0), F(4), F(2), F(5), F(1)}, Rows(P))
 
