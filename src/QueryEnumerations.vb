@@ -28,7 +28,7 @@ End Enum
 ''' </summary>
 Public Enum PlayListArrayPosition
     SavedFilename = 12
-    DontPromptOnClear = 51
+    ConfirmClearList = 51
     FolderLevels = 54
     ShowFileType = 55
     ShowDriveLetter = 56

@@ -420,7 +420,7 @@ Partial Public Class frmPlaylist
         If lvwList.Items.Count > 0 Then
             If User.CheckAccess(User.Access.PlaylistClear, "clear a Playlist") = False Then Exit Sub
             Dim LoopCounter As Integer
-            If PlaylistData(WindowID, PlayListArrayPosition.DontPromptOnClear) <> 0 Then
+            If PlaylistData(WindowID, PlayListArrayPosition.ConfirmClearList) <> 0 Then
                 Dim Response As MsgBoxResult
                 Response = MsgBox("Clear list?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Clear list")
                 If Response = MsgBoxResult.No Then

@@ -77,7 +77,7 @@ Public Class LogOnTests
 
     <Fact> Public Sub UserLogsOnFromTheirUserFileAndFailedAttemptsAreKeptInIt()
         Start()
-        Dim Name As String = "Tester J1"
+        Dim Name As String = "Tester One"
         Dim FileName As String = Ui(Function() UserFiles & Name & UserFilesExt)
         Try
             Ui(Sub()

@@ -128,7 +128,7 @@ Public Class PlaylistTests
 
     Private Shared Sub Clear(ByVal P As frmPlaylist)
         Ui(Sub()
-               PlaylistData(0, PlayListArrayPosition.DontPromptOnClear) = 0
+               PlaylistData(0, PlayListArrayPosition.ConfirmClearList) = 0
                P.ctmListClear.PerformClick()
            End Sub)
     End Sub

@@ -17,7 +17,7 @@ Friend Module PrivateMembers
     End Function
 
     Function MakeWav(ByVal Name As String, ByVal Seconds As Integer) As String
-        Dim Folder As String = Path.Combine(Path.GetTempPath(), "ldjp-j4-" & Guid.NewGuid().ToString("N"))
+        Dim Folder As String = Path.Combine(Path.GetTempPath(), "ldjp-samples-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Folder)
         Dim FileName As String = Path.Combine(Folder, Name & ".wav")
         Dim Rate As Integer = 8000, Bytes As Integer = Rate * 2 * Seconds
