@@ -32,6 +32,12 @@ Public Module App
         AddHandler Application.ThreadException, Sub(Sender, E)
                                                     If Not TypeOf E.Exception Is ThreadAbortException Then Console.Error.WriteLine(E.Exception)
                                                 End Sub
+        ' At the end of the run the runner unloads this domain, which waits for the program's thread
+        ' to end; Mono can leave that thread in its message loop, so the loop is ended first, as
+        ' Application.ExitThread does: its windows are disposed, with no Close? box.
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                             Try : Main.Invoke(New Action(AddressOf Application.ExitThread)) : Catch Ex As Exception : End Try
+                                                         End Sub
         Dim T As New Thread(AddressOf frmMain.Main)
         T.SetApartmentState(ApartmentState.STA)
         T.IsBackground = True
@@ -43,7 +49,11 @@ Public Module App
                 If TypeOf F Is frmMain Then Main = F
             Next
         Loop
-        Wait(3)
+        ' The first start shows the EULA once it has loaded, which takes longer on a busy machine.
+        Until = Now.AddSeconds(60)
+        Do
+            Wait(1)
+        Loop Until Ui(Function() Main.rtbEULA.Visible And Main.cmdContinue.Visible) Or Now > Until
         Ui(AddressOf TieTimersToTheProgramsThread)
         EULAShownAtStart = Ui(Function() Main.rtbEULA.Visible And Main.cmdContinue.Visible)
         Ui(Sub()
