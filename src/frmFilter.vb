@@ -279,7 +279,7 @@ Public Class frmFilter
         Dim iID As Integer = Array.IndexOf(txtValue, txt)
         Dim FieldText As String = cmbField(iID).SelectedItem
         If cmbCriteria(iID).SelectedIndex < 6 Then txt.Text = Processor.ValidateField(FieldText, txt.Text)
-        ' Values reach FilterData only here, after validation, not on each keystroke.
+        ' Typed values reach FilterData only here, after validation, not on each keystroke.
         FilterData(WindowID, iID + 140) = txt.Text
         StopKeyDetection(14 + WindowID) = False
         ToolbarGotFocus = True

@@ -675,12 +675,7 @@ Partial Public Class frmPlaylist
             ' *****
             ' Handle errors
             SaveList = err.Message
-            If OutWriter IsNot Nothing Then
-                Try
-                    OutWriter.Close()
-                Catch
-                End Try
-            End If
+            Try : OutWriter.Close() : Catch Ex As Exception : End Try
         End Try
     End Function
 
