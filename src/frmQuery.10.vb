@@ -27,7 +27,7 @@ Partial Public Class frmQuery
     ''' Removes paths from the locations list according to the mode in QueryData(WindowID, 10). 0 is
     ''' off, 1 is exact match, 2 drops the shorter path found in a longer one, 3 drops the longer
     ''' path that contains a shorter one, and 4 applies all three. The comparison ignores case and
-    ''' matches the text anywhere in the other path, not only at its start.
+    ''' matches the text only at the start of the other path.
     ''' </summary>
     Private Sub RemoveDuplicateLocations()
         ' Mode 0 leaves before saving, so callers that need the list stored must call
@@ -67,7 +67,7 @@ Partial Public Class frmQuery
                             ' Example: with "c:\music" and "c:\music\rock" listed, mode 2 removes
                             ' "c:\music" and mode 3 removes "c:\music\rock".
                             If Len(Dir1) > Len(Dir2) Then
-                                If InStr(Dir1, Dir2) > 0 Then
+                                If InStr(Dir1, Dir2) = 1 Then
                                     Duplicate = True
                                 End If
                             End If
@@ -75,7 +75,7 @@ Partial Public Class frmQuery
 
                         If QueryData(WindowID, 10) = 3 Or QueryData(WindowID, 10) = 4 Then
                             If Len(Dir1) < Len(Dir2) Then
-                                If InStr(Dir2, Dir1) > 0 Then
+                                If InStr(Dir2, Dir1) = 1 Then
                                     Duplicate = True
                                 End If
                             End If

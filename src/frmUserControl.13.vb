@@ -612,6 +612,15 @@ Partial Public Class frmUserControl
         End If
 
 
+        'Check the new username doesn't already exist...
+        '=================================================================================================
+        If Processor.FindInCombo(cmbUser, txtNewUser.Text) >= 0 Then
+            Info.QueueMessage("User name '" & txtNewUser.Text & "' already exists", 992)
+            SelectAllUserNameText()
+            Exit Sub
+        End If
+
+
         'Rename user...
         '=================================================================================================
         UserData(0) = txtNewUser.Text

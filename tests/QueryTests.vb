@@ -159,6 +159,24 @@ Public Class QueryTests
            End Sub)
     End Sub
 
+    <Fact> Public Sub DuplicateRemovalKeepsALocationThatHoldsAnothersPathOutsideIt()
+        Start()
+        Dim Folder As String = MediaFolder()
+        ' A copy kept under another folder holds the first folder's whole path, but lies outside it.
+        Dim Backup As String = Path.Combine(Path.GetTempPath(), "backup" & Guid.NewGuid().ToString("N")) & Folder
+        Directory.CreateDirectory(Backup)
+        Dim Q As frmQuery = NewQuery(Folder)
+        Ui(Sub()
+               Q.ctmLocationsDuplicateAll.PerformClick()
+               Q.fbd1.SelectedPath = Backup
+           End Sub)
+        AnswerDialog(Sub() Q.ctmLocationsAdd.PerformClick(), Sub(Box) Press(Box, "OK"))
+        Ui(Sub()
+               Assert.Equal({Folder & "\", Backup & "\"}, Q.lvwLocations.Items.Cast(Of ListViewItem).Select(Function(I) I.Text))
+               Q.Close()
+           End Sub)
+    End Sub
+
     <Fact> Public Sub TheAddModeButtonStepsThroughTheModesAndTheFindsGoWhereItSays()
         Start()
         Dim P As frmPlaylist = FeedNoPlayer(OpenWindow(Main.mnuWindowNewPlaylist, Playlist))

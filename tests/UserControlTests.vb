@@ -36,16 +36,29 @@ Public Class UserControlTests
                Assert.NotEqual(0, CInt(UserData(43)))
                Assert.Equal(0, CInt(UserData(19)))
            End Sub)
+        Dim Renamed As String = UserFiles & "jobuser2" & UserFilesExt
+        Dim M As Integer = Mark()
+        Ui(Sub()
+               U.cmbUser.SelectedItem = "jobuser"
+               ' A rename to a name already listed, the user's own included, is refused and keeps the file.
+               U.txtNewUser.Text = "jobuser" : Press(U.tb1, 2)
+               Assert.True(File.Exists(UserFile))
+               U.txtNewUser.Text = "jobuser2" : Press(U.tb1, 2)
+               Assert.False(File.Exists(UserFile))
+               Assert.True(User.Load(Renamed, False))
+               Assert.NotEqual(0, CInt(UserData(43)))
+           End Sub)
+        Assert.Contains("User name 'jobuser' already exists", Messages(M))
         Answer(Sub()
-                   U.cmbUser.SelectedItem = "jobuser"
+                   U.cmbUser.SelectedItem = "jobuser2"
                    Press(U.tb1, 3)
                End Sub, "Yes")
         Ui(Sub()
-               Assert.DoesNotContain("jobuser", U.cmbUser.Items.Cast(Of String)())
+               Assert.DoesNotContain("jobuser2", U.cmbUser.Items.Cast(Of String)())
                U.Close()
                Assert.False(U.Visible)
            End Sub)
-        Assert.False(File.Exists(UserFile))
+        Assert.False(File.Exists(Renamed))
     End Sub
 
     <Fact> Public Sub ANewUserNeedsAFreeFileFriendlyNameAndTwoMatchingPasswords()
